@@ -156,8 +156,9 @@ Module MdSend
     Public Sub CeSDeleteSub()
         Dim YYYY As String
 
-        '書き込む項目を代入する
-        YYYY = frmSendInput.DateTimePicker1.Value.ToString("yyyy") '写真保存時の年をセット
+        ' The record and its photo belong to the year the record was read from, not the year now
+        ' on the form, which differs when CeSUpdateSub moves the record to another year.
+        YYYY = YYYYSave '読み込んだ記録の年をセット
 
         CeSFileOpenSub(YYYY)
         CeSDataSMoveSub()

@@ -263,7 +263,7 @@ Friend Class frmGetInput
                 If CInt(dDD) = 0 Then md = "" Else md = dMM & "/" & dDD & " "
                 ' The year node always exists here, because OAry was built from the same file
                 ' names.
-                TreeView1.Nodes.Find("Y" & dYYYY, True).Item(0).Nodes.Add(CStr(NAry(i)), md & dNAME, "fl_Close", "fl_Open")
+                TreeView1.Nodes.Find("Y" & dYYYY, True)(0).Nodes.Add(CStr(NAry(i)), md & dNAME, "fl_Close", "fl_Open")
             Next
             '
             If para <> "" Then
@@ -642,7 +642,7 @@ Friend Class frmGetInput
             If f.updateLink = True Then
                 PictureBox1.Image = f.imageLink
 
-                Dim g As New TRZR_ClassLibrary.PhotoSizeFit
+                Dim g As New TALNOREL_ClassLibrary.PhotoSizeFit
                 g.PhotoSizeFit(f.imageLink, PictureBox1, imageWidth, imageHeight)
                 '
                 PictureBox2.Image = PictureBox1.Image
@@ -665,7 +665,7 @@ Friend Class frmGetInput
             If f.updateLink = True Then
                 PictureBox1.Image = f.imageLink
 
-                Dim g As New TRZR_ClassLibrary.PhotoSizeFit
+                Dim g As New TALNOREL_ClassLibrary.PhotoSizeFit
                 g.PhotoSizeFit(f.imageLink, PictureBox1, imageWidth, imageHeight)
                 '
                 PictureBox2.Image = PictureBox1.Image

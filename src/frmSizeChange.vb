@@ -83,7 +83,7 @@ Public Class frmSizeChange
     End Sub
 
     Public Sub frmSizeChange_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
-        Call (New TRZR_ClassLibrary.Gradation).ControlGradation(Me, e.Graphics, BaseMiddleColor, SystemColors.Control, SystemColors.Control, 3)
+        Call (New TALNOREL_ClassLibrary.Gradation).ControlGradation(Me, e.Graphics, BaseMiddleColor, SystemColors.Control, SystemColors.Control, 3)
     End Sub
 
     Private Sub frmSizeChange_Shown(sender As Object, e As System.EventArgs) Handles MyBase.Shown

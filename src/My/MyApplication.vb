@@ -86,10 +86,16 @@ Namespace My
         ''' </summary>
         Public Function rootDrive() As String
 
-            Dim driveObj As New DriveInfo("D")
+            Dim driveObj As DriveInfo = Nothing
             Dim dirRoot As String
 
-            If driveObj.IsReady Then
+            ' Mono throws for a drive D that does not exist, where Windows answers "not ready".
+            Try
+                driveObj = New DriveInfo("D")
+            Catch ex As ArgumentException
+            End Try
+
+            If driveObj IsNot Nothing AndAlso driveObj.IsReady Then
                 dirRoot = "D:\"
             Else
                 dirRoot = System.IO.Path.GetPathRoot(System.Windows.Forms.Application.StartupPath)
