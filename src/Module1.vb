@@ -272,6 +272,9 @@ Module Module1
                 File.Delete(PhotoFile)
             End If
 
+            ' Image.Save does not go through MONO_IOMAP under Mono, so the path takes the host's separator.
+            PhotoFile = PhotoFile.Replace("\", Path.DirectorySeparatorChar)
+
             ' The format comes from the extension, compared in lower case.
             Select Case Path.GetExtension(PhotoFile).ToLower
                 Case ".png"
