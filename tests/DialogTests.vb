@@ -1,0 +1,81 @@
+Imports System.Diagnostics
+
+''' <summary>The small dialogs: the login at the start and the search results' pop-up.</summary>
+Public Class DialogTests
+
+    <Fact>
+    Public Sub LoginGoesOnOnlyWithThePassword()
+        Ui.Run(Sub()
+                   Password1 = "ひみつ"
+                   Dim f = App.frmLogin
+                   Dim said As List(Of String) = Nothing
+                   Dim stillOpen As Boolean
+                   Dim steps As New Windows.Forms.Timer With {.Interval = 200}
+                   AddHandler steps.Tick, Sub()
+                                              steps.Stop()
+                                              f.TextBox1.Text = "ちがう"
+                                              said = Answering(DialogResult.OK, Sub() f.okBtn.PerformClick())
+                                              stillOpen = f.Visible
+                                              f.TextBox1.Text = "ひみつ"
+                                              f.okBtn.PerformClick()
+                                          End Sub
+                   steps.Start()
+                   f.ShowDialog()
+                   Assert.Equal({"パスワードが違います"}, said)
+                   Assert.True(stillOpen)
+                   Assert.False(f.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CancelAtTheLoginEndsTheProgram()
+        ' The real program, started with login on, as a user would start it.
+        Dim home As String = Path.Combine(Path.GetTempPath(), "pelrira-home-" & Guid.NewGuid().ToString("N"))
+        Dim keys As String = Path.Combine(home, ".mono/registry/CurrentUser/software/vb and vba program settings/pelrira/startup")
+        Directory.CreateDirectory(keys)
+        File.WriteAllText(Path.Combine(keys, "values.xml"),
+            "<values><value name=""PATH"" type=""string"">" & home & "/</value>" &
+            "<value name=""loginFlag"" type=""string"">True</value>" &
+            "<value name=""Password1"" type=""string"">ひみつ</value>" &
+            "<value name=""midashiSW"" type=""string"">1</value></values>")
+        Dim start As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PelriRaNX.exe") & """") With {.UseShellExecute = False}
+        start.EnvironmentVariables("HOME") = home
+        Using app As Process = Process.Start(start)
+            Dim window As String = ""
+            For i As Integer = 1 To 100
+                window = XDo("search --name Ceremony").Trim()
+                If window <> "" Then Exit For
+                Threading.Thread.Sleep(200)
+            Next
+            Assert.NotEqual("", window)
+            XDo("mousemove --window " & window.Split(CChar(vbLf))(0) & " 235 82 click 1")
+            Dim ended As Boolean = app.WaitForExit(20000)
+            If Not ended Then app.Kill()
+            Assert.True(ended, "the program went on after the login was cancelled")
+        End Using
+    End Sub
+
+    Private Shared Function XDo(args As String) As String
+        Using p As Process = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim text As String = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return text
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub PopupShowsTheAmountInYenFromEitherSearch()
+        Ui.Run(Sub()
+                   For Each c In {({"12,500", "12,500円"}), ({"0012500", "12,500円"}), ({"", ""}), ({"0000000", ""})}
+                       Dim p As New PelriRa.NX.frmPopup
+                       p.SRKubunLink = 2
+                       p.KingakuLink = c(0)
+                       p.pFileNameLink = ""
+                       p.Show()
+                       Assert.Equal(c(1), p.Label15.Text)
+                       Assert.Equal("催事名", p.Label2.Text)
+                       p.Close()
+                   Next
+               End Sub)
+    End Sub
+End Class
