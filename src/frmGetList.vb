@@ -219,8 +219,8 @@ Friend Class frmGetList
             Label10.Text = DataGridView1(0, e.RowIndex).Value
             Label11.Text = DataGridView1(1, e.RowIndex).Value
             ' The amount is rebuilt from the comma-formatted grid text, so the commas are stripped
-            ' before CInt.
-            Label12.Text = CInt(Replace(DataGridView1(2, e.RowIndex).Value, ",", "")).ToString("#,#円")
+            ' before CInt. A gift of an item alone has an empty amount cell, which stays empty.
+            Label12.Text = If(DataGridView1(2, e.RowIndex).Value = "", "", CInt(Replace(DataGridView1(2, e.RowIndex).Value, ",", "")).ToString("#,#円"))
             Label13.Text = DataGridView1(3, e.RowIndex).Value
             Label14.Text = DataGridView1(5, e.RowIndex).Value
             TextBox1.Text = DataGridView1(6, e.RowIndex).Value

@@ -144,7 +144,7 @@ Friend Class frmSendList
             Label10.Text = DataGridView1(0, e.RowIndex).Value
             Label11.Text = DataGridView1(1, e.RowIndex).Value
             Label15.Text = DataGridView1(2, e.RowIndex).Value
-            Label12.Text = IIf(DataGridView1(3, e.RowIndex).Value = "", "", CInt(Replace(DataGridView1(3, e.RowIndex).Value, ",", "")).ToString("#,#円"))
+            Label12.Text = If(DataGridView1(3, e.RowIndex).Value = "", "", CInt(Replace(DataGridView1(3, e.RowIndex).Value, ",", "")).ToString("#,#円"))
             Label13.Text = DataGridView1(4, e.RowIndex).Value
             Label14.Text = DataGridView1(6, e.RowIndex).Value
             TextBox2.Text = DataGridView1(7, e.RowIndex).Value

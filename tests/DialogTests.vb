@@ -24,6 +24,7 @@ Public Class DialogTests
                    Assert.Equal({"パスワードが違います"}, said)
                    Assert.True(stillOpen)
                    Assert.False(f.Visible)
+                   f.Dispose()
                End Sub)
     End Sub
 

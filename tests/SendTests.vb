@@ -99,7 +99,7 @@ Public Class SendTests
                    f.Show()
                    Pump()
                    Enter(f, New Date(y, 3, 3), "佐藤花子", "結婚祝い", "30000", "食器")
-                   Enter(f, New Date(y, 1, 5), "田中三郎", "新築祝い", "10000", "")
+                   Enter(f, New Date(y, 1, 5), "田中三郎", "新築祝い", "", "時計")
                    Enter(f, New Date(y, 4, 4), "消す人", "お見舞い", "3000", "")
                    ClickRow(f, "消す人")
                    Answering(DialogResult.Yes, Sub() f.deleteBtn.PerformClick())
@@ -115,6 +115,8 @@ Public Class SendTests
                    Assert.Equal({"田中三郎", "佐藤花子"}, grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
                    Assert.Equal("登録件数：2", App.frmMDIForm.ssLabel1.Text)
                    Assert.True(l.csvBtn.Enabled)
+                   Fire(l, "DataGridView1_CellClick", New DataGridViewCellEventArgs(0, 0))
+                   Assert.Equal("", l.Label12.Text)
 
                    l.TextBox1.Text = "祝い　食器"
                    l.searchBtn.PerformClick()
