@@ -85,7 +85,7 @@ Module Module1
     Public Sub registryGetSub()
         Cere_Path = (GetSetting("PelriRa", "Startup", "PATH", ""))
         ' CInt and CBool throw if the stored setting is not a valid number or Boolean.
-        midashiSw = CShort(CInt(GetSetting("PelriRa", "Startup", "midashiSW", CStr(0))))
+        midashiSw = CShort(CInt(GetSetting("PelriRa", "Startup", "midashiSw", CStr(0))))
         loginFlag = CBool(GetSetting("PelriRa", "Startup", "loginFlag", CStr(False)))
         Password1 = (GetSetting("PelriRa", "Startup", "Password1", ""))
 

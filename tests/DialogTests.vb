@@ -38,7 +38,7 @@ Public Class DialogTests
             "<values><value name=""PATH"" type=""string"">" & home & "/</value>" &
             "<value name=""loginFlag"" type=""string"">True</value>" &
             "<value name=""Password1"" type=""string"">ひみつ</value>" &
-            "<value name=""midashiSW"" type=""string"">1</value></values>")
+            "<value name=""midashiSw"" type=""string"">1</value></values>")
         Dim start As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PelriRaNX.exe") & """") With {.UseShellExecute = False}
         start.EnvironmentVariables("HOME") = home
         Using app As Process = Process.Start(start)
