@@ -256,4 +256,50 @@ Module MdSend
             fileBuf(loopX) = fileBuf(loopX) Xor &HFF
         Next
     End Sub
+
+    '****************************************************************************
+    ' 一年分の差し上げ物（削除済を除く）を語で絞り込み（AND）、一覧に表示する
+    '****************************************************************************
+    ''' <summary>
+    ''' Fills the grid of frmSendInput or frmSendList (columns 日付, 相手先, 理由, 金額, 品物, 写真,
+    ''' お返し, 備考; the photo cell's Tag holds the record number), sorted by date, and returns the
+    ''' number of rows.
+    ''' </summary>
+    Public Function CeSGridLoadFunction(ByVal DGView As DataGridView, ByVal YYYY As String, ByVal keyword As String) As Integer
+        Dim j As Integer = 0
+        Dim fName As String = ceremonyFolder & "\CeS" & YYYY & ".dat"
+
+        DGView.RowCount = 0
+        If File.Exists(fName) Then
+            Dim fs As New FileStream(fName, FileMode.Open, FileAccess.Read)
+            While fs.Position < fs.Length
+                Dim spos As Integer = fs.Position
+                If CeSReadFunction(fs) Then
+                    ' 理由・相手先・品物・お返し・備考をタブでつないで検索する
+                    Dim sText As String = Trim(CeSFileRec.CeSRiyu) & vbTab & Trim(CeSFileRec.CeSAite) & vbTab & Trim(CeSFileRec.CeSMono) &
+                                          vbTab & Trim(CeSFileRec.CeSKaesi) & vbTab & Trim(CeSFileRec.CeSBiko)
+                    If CeSFileRec.CeSFlag = "0" AndAlso searchEngine(keyword, sText, "AND") Then
+                        j = j + 1
+                        DGView.RowCount = j
+                        DGView.Item(0, j - 1).Value = Trim(CeSFileRec.CeSYMD)
+                        DGView.Item(1, j - 1).Value = Trim(CeSFileRec.CeSAite).Replace(vbNullChar, "")
+                        DGView.Item(2, j - 1).Value = Trim(CeSFileRec.CeSRiyu).Replace(vbNullChar, "")
+                        DGView.Item(3, j - 1).Value = CInt(CeSFileRec.CeSKin).ToString("#,#")
+                        DGView.Item(4, j - 1).Value = Trim(CeSFileRec.CeSMono).Replace(vbNullChar, "")
+                        DGView.Item(6, j - 1).Value = Trim(CeSFileRec.CeSKaesi).Replace(vbNullChar, "")
+                        DGView.Item(7, j - 1).Value = Trim(CeSFileRec.CeSBiko).Replace(vbNullChar, "")
+                        'サムネール用画像ファイル名（Tag はファイル内のレコード番号）
+                        Dim i As Integer = Int(spos / Len(CeSFileRec)) + 1
+                        DGView.Item(5, j - 1).Value = PhotoThumbsDispFunction(CeSPhotoFilePath(YYYY, i))
+                        DGView.Item(5, j - 1).Tag = i
+                    End If
+                End If
+            End While
+            fs.Close()
+        End If
+
+        DGView.Sort(DGView.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
+        DGView.ClearSelection()
+        Return j
+    End Function
 End Module

@@ -305,53 +305,10 @@ Friend Class frmSendInput
 
     '一年分の差し上げ物を抽出してデータグリッドに登録する処理
     Private Sub CeSsearchSub()
-        Dim j As Integer = 0
-        Dim YYYY As String = ComboBox5.Text
-        Dim fName As String = ceremonyFolder & "\CeS" & YYYY & ".dat"
-
         Cursor = Cursors.WaitCursor
-        DataGridView1.RowCount = 0
-        If System.IO.File.Exists(fName) Then
-            Dim file As New System.IO.FileStream(fName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-            While file.Position < file.Length
-                Dim spos As Integer = file.Position
-                If CeSReadFunction(file) Then
-                    If CeSFileRec.CeSFlag = "0" AndAlso CeSsearchOK() Then
-                        j = j + 1
-                        DataGridView1.RowCount = j
-                        DataGridView1.Item(0, j - 1).Value = Trim(CeSFileRec.CeSYMD)
-                        DataGridView1.Item(1, j - 1).Value = Trim(CeSFileRec.CeSAite).Replace(vbNullChar, "")
-                        DataGridView1.Item(2, j - 1).Value = Trim(CeSFileRec.CeSRiyu).Replace(vbNullChar, "")
-                        DataGridView1.Item(3, j - 1).Value = CInt(CeSFileRec.CeSKin).ToString("#,#")
-                        DataGridView1.Item(4, j - 1).Value = Trim(CeSFileRec.CeSMono).Replace(vbNullChar, "")
-                        DataGridView1.Item(6, j - 1).Value = Trim(CeSFileRec.CeSKaesi).Replace(vbNullChar, "")
-                        DataGridView1.Item(7, j - 1).Value = Trim(CeSFileRec.CeSBiko).Replace(vbNullChar, "")
-                        'サムネール用画像ファイル名（Tag はファイル内のレコード番号）
-                        Dim i As Integer = Int(spos / Len(CeSFileRec)) + 1
-                        DataGridView1.Item(5, j - 1).Value = PhotoThumbsDispFunction(CeSPhotoFilePath(YYYY, i))
-                        DataGridView1.Item(5, j - 1).Tag = i
-                    End If
-                End If
-            End While
-            file.Close()
-        End If
-
-        DataGridView1.Sort(DataGridView1.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
-        DataGridView1.ClearSelection()
-
-        frmMDIForm.ssLabel1.Text = "登録件数：" & j
+        frmMDIForm.ssLabel1.Text = "登録件数：" & CeSGridLoadFunction(DataGridView1, ComboBox5.Text, TextBox7.Text)
         Cursor = Cursors.Default
     End Sub
-
-    '抽出条件を満たす場合、true を返す
-    Private Function CeSsearchOK() As Boolean
-        Dim sText As String = Trim(CeSFileRec.CeSRiyu)
-        sText &= vbTab & Trim(CeSFileRec.CeSAite) '相手先
-        sText &= vbTab & Trim(CeSFileRec.CeSMono) '品物
-        sText &= vbTab & Trim(CeSFileRec.CeSKaesi) 'お返し
-        sText &= vbTab & Trim(CeSFileRec.CeSBiko) '備考
-        Return Module1.searchEngine(TextBox7.Text, sText, "AND")
-    End Function
 
     Private Sub InputAreaInitSub()
         DateTimePicker1.Value = Today

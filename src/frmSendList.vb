@@ -83,57 +83,14 @@ Friend Class frmSendList
 
     Private Sub CeSsearchSub()
         Cursor = Cursors.WaitCursor
-        Dim recCount As Integer = 0
-        Dim YYYY As String = ComboBox1.Text
-        Dim fName As String = ceremonyFolder & "\CeS" & YYYY & ".dat"
-
-        DataGridView1.RowCount = 0
         MeisaiClearSub()
-        If IO.File.Exists(fName) Then
-            Dim fhandle As New IO.FileStream(fName, IO.FileMode.Open, IO.FileAccess.Read)
-            Do Until fhandle.Position >= fhandle.Length
-                Dim recTop As Integer = fhandle.Position
-                If MdSend.CeSReadFunction(fhandle) Then
-                    If CeSFileRec.CeSFlag = "0" AndAlso CeSsearchOK() Then
-                        recCount = recCount + 1
-                        DataGridView1.RowCount = recCount
-                        DataGridView1(0, recCount - 1).Value = Trim(CeSFileRec.CeSYMD)
-                        DataGridView1(1, recCount - 1).Value = Trim(CeSFileRec.CeSAite).Replace(Chr(0), "")
-                        DataGridView1(2, recCount - 1).Value = Trim(CeSFileRec.CeSRiyu).Replace(Chr(0), "")
-                        DataGridView1(3, recCount - 1).Value = CInt(CeSFileRec.CeSKin).ToString("#,#")
-                        DataGridView1(4, recCount - 1).Value = Trim(CeSFileRec.CeSMono).Replace(Chr(0), "")
-                        DataGridView1(6, recCount - 1).Value = Trim(CeSFileRec.CeSKaesi).Replace(Chr(0), "")
-                        DataGridView1(7, recCount - 1).Value = Trim(CeSFileRec.CeSBiko).Replace(Chr(0), "")
-                        ' 写真（Tag はファイル内のレコード番号）
-                        Dim photoNumber As Integer = Int(recTop / Len(CeSFileRec)) + 1
-                        DataGridView1(5, recCount - 1).Value = PhotoThumbsDispFunction(CeSPhotoFilePath(YYYY, photoNumber))
-                        DataGridView1(5, recCount - 1).Tag = photoNumber
-                    End If
-                End If
-            Loop
-            fhandle.Close()
-        End If
-
-        'データグリッドビューをソート
-        DataGridView1.Sort(DataGridView1.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
-        csvBtn.Enabled = DataGridView1.RowCount > 0
-        DataGridView1.ClearSelection()
+        Dim recCount As Integer = CeSGridLoadFunction(DataGridView1, ComboBox1.Text, TextBox1.Text)
+        csvBtn.Enabled = recCount > 0
 
         '読込件数
         frmMDIForm.ssLabel1.Text = "登録件数：" & recCount
-
         Cursor = Cursors.Default
     End Sub
-
-    '検索文字を満たす場合、true を返す
-    Private Function CeSsearchOK() As Boolean
-        Dim sText As String = Trim(CeSFileRec.CeSRiyu)
-        sText &= vbTab & Trim(CeSFileRec.CeSAite) '相手先
-        sText &= vbTab & Trim(CeSFileRec.CeSMono) '品物
-        sText &= vbTab & Trim(CeSFileRec.CeSKaesi) 'お返し
-        sText &= vbTab & Trim(CeSFileRec.CeSBiko) '備考
-        Return Module1.searchEngine(TextBox1.Text, sText, "AND")
-    End Function
 
     '---------------------------------------------------------------------------
     '　DataGridView1クリックイベント処理
