@@ -1,7 +1,7 @@
 ''' <summary>いただき物: the ceremonies (frmGetDialog and the tree), frmGetInput with MdGet, frmGetList.</summary>
 Public Class GetTests
 
-    Private Shared Function AddCeremony(radio As Integer, day As Date, name As String, Optional oldName As String = "", Optional node As String = "") As List(Of String)
+    Friend Shared Function AddCeremony(radio As Integer, day As Date, name As String, Optional oldName As String = "", Optional node As String = "") As List(Of String)
         Dim d As New PelriRa.NX.frmGetDialog
         d.RadioLink = radio
         d.DateLink = day
@@ -23,7 +23,7 @@ Public Class GetTests
         Return tree.Nodes.Cast(Of TreeNode).SelectMany(Function(y) {y.Name & "=" & y.Text}.Concat(y.Nodes.Cast(Of TreeNode).Select(Function(n) n.Name & "=" & n.Text))).ToArray()
     End Function
 
-    Private Shared Sub OpenCeremony(f As Object, name As String)
+    Friend Shared Sub OpenCeremony(f As Object, name As String)
         Dim tree As TreeView = f.TreeView1
         Dim node As TreeNode = tree.Nodes.Find(name, True)(0)
         tree.SelectedNode = node
@@ -116,6 +116,48 @@ Public Class GetTests
                    Assert.Equal("", l.Label12.Text)
                    Assert.Equal("時計", l.Label13.Text)
                    l.Close()
+               End Sub)
+    End Sub
+
+    ''' <summary>A click on a tool strip button, as the strip hands it on (Mono's PerformClick does not).</summary>
+    Private Shared Sub Click(dialog As Form, button As ToolStripItem)
+        Fire(dialog, "ToolStrip1_ItemClicked", New ToolStripItemClickedEventArgs(button))
+    End Sub
+
+    <Fact>
+    Public Sub PhotoComesBackResizedTurnedAndCroppedAsShown()
+        Ui.Run(Sub()
+                   NewRoot()
+                   Dim f = App.frmGetInput
+                   f.Show()
+                   f.PictureBox1.Image = New Bitmap(2000, 1000)
+                   f.PictureBox2.Image = f.PictureBox1.Image
+                   Dim shown As String = ""
+                   WhenOpen(Of PelriRa.NX.frmSizeChange)(Sub(d)
+                                                             Click(d, d.tsSmall)
+                                                             Click(d, d.tsRight90)
+                                                             shown = d.ssLabel12.Text
+                                                             Click(d, d.tsSave)
+                                                         End Sub, Sub() f.csPhotoSize_Click(Nothing, EventArgs.Empty))
+                   Assert.Equal(" 実ｻｲｽﾞ 900×1800", shown)
+                   Assert.Equal(New Size(900, 1800), f.PictureBox1.Image.Size)
+                   Assert.Same(f.PictureBox1.Image, f.PictureBox2.Image)
+
+                   ' The frame is drawn on the preview; the crop is taken from the photo at the zoom shown.
+                   Dim zoom As Integer
+                   WhenOpen(Of PelriRa.NX.frmTrimming)(Sub(d)
+                                                           zoom = CInt(d.ssLabel1.Text.Replace("ズーム比 ", "").Replace("%", ""))
+                                                           Fire(d, "PictureBox1_MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 10, 20, 0))
+                                                           Fire(d, "PictureBox1_MouseMove", New MouseEventArgs(MouseButtons.Left, 0, 110, 70, 0))
+                                                           Fire(d, "PictureBox1_MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 110, 70, 0))
+                                                           shown = d.ssLabel6.Text
+                                                           Click(d, d.tsTrimming)
+                                                           Click(d, d.tsSave)
+                                                       End Sub, Sub() f.csPhotoTrim_Click(Nothing, EventArgs.Empty))
+                   Assert.Equal("ﾄﾘﾐﾝｸﾞｻｲｽﾞ 100×50", shown)
+                   Assert.True(zoom < 100)
+                   Assert.Equal(New Size(CInt(100 * 100 / zoom), CInt(50 * 100 / zoom)), f.PictureBox1.Image.Size)
+                   f.Close()
                End Sub)
     End Sub
 End Class

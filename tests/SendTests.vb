@@ -1,7 +1,7 @@
 ''' <summary>差し上げ物: frmSendInput with MdSend, and frmSendList.</summary>
 Public Class SendTests
 
-    Private Shared Sub Enter(f As PelriRa.NX.frmSendInput, day As Date, aite As String, riyu As String, kin As String, mono As String, Optional photo As Image = Nothing)
+    Friend Shared Sub Enter(f As PelriRa.NX.frmSendInput, day As Date, aite As String, riyu As String, kin As String, mono As String, Optional photo As Image = Nothing)
         f.DateTimePicker1.Value = day
         f.ComboBox1.Text = aite
         f.ComboBox2.Text = riyu

@@ -71,6 +71,34 @@ Friend Module Ui
         Return seen
     End Function
 
+    ''' <summary>
+    ''' Runs the steps once on the dialog of type T that the action opens with ShowDialog.
+    ''' </summary>
+    Public Sub WhenOpen(Of T As Form)(steps As Action(Of T), action As Action)
+        Dim failure As Exception = Nothing
+        Dim timer As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   Dim dialog As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                                   If dialog IsNot Nothing AndAlso dialog.Visible Then
+                                       timer.Stop()
+                                       Try
+                                           steps(dialog)
+                                       Catch ex As Exception
+                                           failure = ex
+                                           dialog.Dispose()
+                                       End Try
+                                   End If
+                               End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Stop()
+            timer.Dispose()
+        End Try
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
     ''' <summary>Lets the shown forms handle their pending messages (Shown and the like).</summary>
     Public Sub Pump()
         For i As Integer = 1 To 5
