@@ -32,10 +32,6 @@ Public Class FindTests
         r.Close()
     End Sub
 
-    Private Shared Function Rows(grid As DataGridView, ParamArray columns() As Integer) As String()
-        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", columns.Select(Function(c) CStr(r.Cells(c).Value)))).ToArray()
-    End Function
-
     <Fact>
     Public Sub SearchFindsGiftsGivenReceivedOrBothByYearAndKeywords()
         Ui.Run(Sub()

@@ -100,7 +100,7 @@ Public Class GetTests
                    ' Deleting the middle row keeps each row's record number in its Tag.
                    Fire(f, "DataGridView1_CellClick", New DataGridViewCellEventArgs(0, 1))
                    Answering(DialogResult.Yes, Sub() f.deleteBtn.PerformClick())
-                   Assert.Equal({"山田太郎", "鈴木一郎"}, Enumerable.Range(0, f.DataGridView1.RowCount).Select(Function(i) CStr(f.DataGridView1(1, i).Value)).ToArray())
+                   Assert.Equal({"山田太郎", "鈴木一郎"}, Rows(f.DataGridView1, 1))
                    Assert.Equal({1, 3}, Enumerable.Range(0, f.DataGridView1.RowCount).Select(Function(i) CInt(f.DataGridView1(4, i).Tag)).ToArray())
                    f.Close()
 
@@ -108,7 +108,7 @@ Public Class GetTests
                    Dim l = App.frmGetList
                    l.Show()
                    OpenCeremony(l, "CeR20240505結婚式")
-                   Assert.Equal({"鈴木一郎", "山田太郎"}, Enumerable.Range(0, l.DataGridView1.RowCount).Select(Function(i) CStr(l.DataGridView1(1, i).Value)).ToArray())
+                   Assert.Equal({"鈴木一郎", "山田太郎"}, Rows(l.DataGridView1, 1))
                    Assert.Equal("30,000", l.DataGridView1(2, 1).Value)
                    Assert.Equal("登録件数：2", App.frmMDIForm.ssLabel1.Text)
                    ' A gift of an item alone shows no amount.

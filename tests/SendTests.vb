@@ -112,7 +112,7 @@ Public Class SendTests
                    Assert.Equal({CStr(y), CStr(y - 2)}, l.ComboBox1.Items.Cast(Of String).ToArray())
                    Dim grid As DataGridView = l.DataGridView1
                    ' Newest year first, only its live records, sorted by date.
-                   Assert.Equal({"田中三郎", "佐藤花子"}, grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
+                   Assert.Equal({"田中三郎", "佐藤花子"}, Rows(grid, 1))
                    Assert.Equal("登録件数：2", App.frmMDIForm.ssLabel1.Text)
                    Assert.True(l.csvBtn.Enabled)
                    Fire(l, "DataGridView1_CellClick", New DataGridViewCellEventArgs(0, 0))
@@ -120,14 +120,14 @@ Public Class SendTests
 
                    l.TextBox1.Text = "祝い　食器"
                    l.searchBtn.PerformClick()
-                   Assert.Equal({"佐藤花子"}, grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
+                   Assert.Equal({"佐藤花子"}, Rows(grid, 1))
                    Fire(l, "DataGridView1_CellClick", New DataGridViewCellEventArgs(0, 0))
                    Assert.Equal("30,000円", l.Label12.Text)
                    Assert.Equal("結婚祝い", l.Label15.Text)
 
                    l.TextBox1.Text = ""
                    l.ComboBox1.SelectedIndex = 1
-                   Assert.Equal({"高橋次郎"}, grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
+                   Assert.Equal({"高橋次郎"}, Rows(grid, 1))
                    l.Close()
                End Sub)
     End Sub

@@ -119,6 +119,11 @@ Friend Module Program
         target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(target, {target, e})
     End Sub
 
+    ''' <summary>The grid's rows, each as its cells in the given columns joined with "|".</summary>
+    Public Function Rows(grid As DataGridView, ParamArray columns() As Integer) As String()
+        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", columns.Select(Function(c) CStr(r.Cells(c).Value)))).ToArray()
+    End Function
+
     ''' <summary>The live records (flag "0") of a gifts-given file, read with MdSend.</summary>
     Public Function LiveSent(yyyy As Integer) As List(Of MdSend.ceremonySndRecTemplate)
         Dim list As New List(Of MdSend.ceremonySndRecTemplate)
