@@ -205,6 +205,9 @@ Friend Class frmSendInput
             'ボタンの抑制
             deleteBtn.Enabled = True
             DataGridView1.Enabled = False
+            ComboBox5.Enabled = False
+            TextBox7.Enabled = False
+            searchBtn.Enabled = False
 
             'ファイルFunctionボタンの抑制
             WinChangeEnabledSub(False)
@@ -322,6 +325,9 @@ Friend Class frmSendInput
         PhotoClearSub()         '写真
         deleteBtn.Enabled = False
         DataGridView1.Enabled = True
+        ComboBox5.Enabled = True
+        TextBox7.Enabled = True
+        searchBtn.Enabled = True
         rowSave = -1
     End Sub
 

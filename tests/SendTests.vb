@@ -47,8 +47,13 @@ Public Class SendTests
                    Assert.NotNull(f.DataGridView1(5, 1).Value)
 
                    ' An update in the same year rewrites the record in place.
+                   ' While a row is edited, nothing may reload the grid under it; キャンセル frees it.
                    ClickRow(f, "佐藤花子")
-                   Assert.False(f.DataGridView1.Enabled)
+                   Assert.Equal({False, False, False, False}, {f.DataGridView1.Enabled, f.ComboBox5.Enabled, f.TextBox7.Enabled, f.searchBtn.Enabled})
+                   f.clearBtn.PerformClick()
+                   Assert.Equal({True, True, True, True}, {f.DataGridView1.Enabled, f.ComboBox5.Enabled, f.TextBox7.Enabled, f.searchBtn.Enabled})
+
+                   ClickRow(f, "佐藤花子")
                    f.TextBox3.Text = "50000"
                    f.enterBtn.PerformClick()
                    Assert.Equal("0050000", LiveSent(y)(0).CeSKin)
