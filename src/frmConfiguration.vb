@@ -212,7 +212,8 @@ Partial Friend Class frmConfiguration
                 kosinBtn.Enabled = False
 
                 If newRoot Then
-                    frmMDIForm.Close()
+                    ' 本体は、この画面が閉じた後で呼び出し元が閉じる
+                    DialogResult = DialogResult.Abort
                 End If
             End If
         End If

@@ -244,7 +244,7 @@ Friend Class frmMDIForm
                 ' The dialog is modal. ShowDialog does not dispose the form, so it is disposed
                 ' explicitly.
                 Dim NewFrm As New frmConfiguration
-                NewFrm.ShowDialog()
+                If NewFrm.ShowDialog() = DialogResult.Abort Then Close()
                 NewFrm.Dispose()
 
         End Select
@@ -318,7 +318,7 @@ Friend Class frmMDIForm
             Case Is = "tsEnvironment"
 
                 Dim NewFrm As New frmConfiguration
-                NewFrm.ShowDialog()
+                If NewFrm.ShowDialog() = DialogResult.Abort Then Close()
                 NewFrm.Dispose()
 
         End Select

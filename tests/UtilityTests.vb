@@ -77,6 +77,37 @@ Public Class UtilityTests
     End Sub
 
     <Fact>
+    Public Sub ARootChangeClosesTheProgram()
+        Ui.Run(Sub()
+                   NewRoot()
+                   Dim newFolder As String = Path.Combine(Path.GetTempPath(), "pelrira-new-" & Guid.NewGuid().ToString("N")) & "\"
+                   Directory.CreateDirectory(newFolder)
+                   Dim m = App.frmMDIForm
+                   m.Show()
+                   Pump()
+                   m.ViewOpenSub(0)
+                   ' Mono ends the program only when the main window closes after the dialog's own loop.
+                   Dim dialogOpenAtClose As Boolean = True
+                   AddHandler m.FormClosing, Sub() dialogOpenAtClose = Application.OpenForms.OfType(Of PelriRa.NX.frmConfiguration)().Any()
+                   Dim said As List(Of String) = Nothing
+                   ' The folder as rootBtn's folder dialog hands it on; いいえ: use it without copying.
+                   WhenOpen(Of PelriRa.NX.frmConfiguration)(
+                       Sub(f)
+                           f.GetType().GetField("folderName", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, newFolder)
+                           f.kosinBtn.Enabled = True
+                           said = Answering(DialogResult.No, Sub() f.kosinBtn.PerformClick())
+                           If f.DialogResult = DialogResult.None Then f.Close()
+                       End Sub,
+                       Sub() Fire(m, "mnEnvironment_DropDownItemClicked", New ToolStripItemClickedEventArgs(m.mnEnvironment)))
+                   Assert.Equal(2, said.Count)
+                   Assert.Equal(newFolder, GetSetting("PelriRa", "Startup", "PATH"))
+                   Assert.True(m.IsDisposed, "the main window stayed open after the root change")
+                   Assert.False(dialogOpenAtClose)
+                   Assert.Equal("0", GetSetting("PelriRa", "Startup", "CurrentView"))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RootFolderIsCopiedWithItsSize()
         Dim src As String = NewRoot()
         File.WriteAllBytes(ceremonyFolder & "/CeS2024.dat", New Byte(477) {})
