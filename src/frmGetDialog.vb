@@ -149,7 +149,7 @@ Public Class frmGetDialog
         End If
     End Sub
 
-    Private Sub ComboBox1_TextChanged(sender As Object, e As EventArgs) Handles ComboBox1.TextChanged
+    Private Sub ComboBox1_TextChanged(sender As Object, e As EventArgs) Handles ComboBox1.TextChanged, ComboBox1.SelectedIndexChanged
         If LoadSw = True Then
             Label22.Text = WarekiEditFunction("年", CDate(ComboBox1.Text & "/01/01"))
             updateBtn.Enabled = True
@@ -172,7 +172,7 @@ Public Class frmGetDialog
             Exit Sub
         End If
 
-        Dim errChr() As Char = Path.GetInvalidFileNameChars
+        Dim errChr() As Char = Path.GetInvalidFileNameChars.Union("\/:*?""<>|").ToArray
         If TextBox1.Text.IndexOfAny(errChr) <> -1 Then
             MsgBox("名称に不適当な文字（/*;:,\<>?|""など）が含まれています", CType(vbCritical + vbMsgBoxSetForeground, MsgBoxStyle), "徒然Ceremony.NX")
             TextBox1.Focus()

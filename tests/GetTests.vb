@@ -39,9 +39,11 @@ Public Class GetTests
                    Assert.True(File.Exists(ceremonyFolder & "\CeR20240315祖父の葬儀.dat"))
                    Assert.True(File.Exists(ceremonyFolder & "\CeR20230000法事.dat"))
 
-                   ' Taken, and a character no file name can hold: both refused.
+                   ' Taken, and a character a Windows file name cannot hold: both refused.
                    Assert.Contains("指定した日付・冠婚葬祭名は登録済みです", AddCeremony(2, #2023-01-01#, "法事"))
-                   Assert.Contains("名称に不適当な文字（/*;:,\<>?|""など）が含まれています", AddCeremony(1, #2024-03-15#, "a/b"))
+                   For Each name In {"a/b", "a\b", "a?b"}
+                       Assert.Contains("名称に不適当な文字（/*;:,\<>?|""など）が含まれています", AddCeremony(1, #2024-03-15#, name))
+                   Next
                    Assert.Equal(2, Directory.GetFiles(ceremonyFolder).Length)
 
                    ' Renaming moves the file and its photo folder.
@@ -63,6 +65,28 @@ Public Class GetTests
                    Assert.False(File.Exists(ceremonyFolder & "\CeR20240316祖母の葬儀.dat"))
                    Assert.False(Directory.Exists(ceremonyFolder & "\CeR20240316祖母の葬儀"))
                    Assert.Equal({"Y2023=2023年(令和5年)", "CeR20230000法事=法事"}, Nodes(f.TreeView1))
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AYearOnlyCeremonyMovesToTheYearChosen()
+        Ui.Run(Sub()
+                   NewRoot()
+                   AddCeremony(2, #2023-01-01#, "法事")
+                   Dim f = App.frmGetInput
+                   f.Show()
+                   f.TreeView1.SelectedNode = f.TreeView1.Nodes.Find("CeR20230000法事", True)(0)
+                   WhenOpen(Of PelriRa.NX.frmGetDialog)(
+                       Sub(d)
+                           d.ComboBox1.SelectedItem = "2021"
+                           Assert.Equal("令和3年", d.Label22.Text)
+                           Assert.True(d.updateBtn.Enabled)
+                           d.updateBtn.PerformClick()
+                       End Sub,
+                       Sub() f.csTvHenko_Click(Nothing, EventArgs.Empty))
+                   Assert.Equal({"CeR20210000法事.dat"}, Directory.GetFiles(ceremonyFolder).Select(Function(p) Path.GetFileName(p)).ToArray())
+                   Assert.Equal({"Y2021=2021年(令和3年)", "CeR20210000法事=法事"}, Nodes(f.TreeView1))
                    f.Close()
                End Sub)
     End Sub
