@@ -333,6 +333,7 @@ Friend Class frmPhotoSearch
         ' running across two fields.
         searchStr1 = searchStr1 & vbTab & Trim(CeSFileRec.CeSAite)
         searchStr1 = searchStr1 & vbTab & Trim(CeSFileRec.CeSMono)
+        searchStr1 = searchStr1 & vbTab & Trim(CeSFileRec.CeSKaesi)
         searchStr1 = searchStr1 & vbTab & Trim(CeSFileRec.CeSBiko)
         Return searchEngine(ComboBox3.Text, searchStr1, IIf(RadioButton6.Checked, "AND", "OR"))
     End Function
@@ -346,6 +347,7 @@ Friend Class frmPhotoSearch
         searchStr1 = Trim(riyuSave)
         searchStr1 = searchStr1 & vbTab & Trim(CeRFileRec.CeRAite)
         searchStr1 = searchStr1 & vbTab & Trim(CeRFileRec.CeRMono)
+        searchStr1 = searchStr1 & vbTab & Trim(CeRFileRec.CeRKaesi)
         searchStr1 = searchStr1 & vbTab & Trim(CeRFileRec.CeRBiko)
         Return searchEngine(ComboBox3.Text, searchStr1, IIf(RadioButton6.Checked, "AND", "OR"))
 

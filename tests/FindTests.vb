@@ -21,6 +21,7 @@ Public Class FindTests
         r.DateTimePicker1.Value = New Date(y, 5, 5)
         r.ComboBox1.Text = "佐藤花子"
         r.TextBox3.Text = "10000"
+        r.ComboBox3.Text = "内祝い"
         r.PictureBox1.Image = New Bitmap(40, 30)
         r.PictureBox2.Image = r.PictureBox1.Image
         r.enterBtn.PerformClick()
@@ -102,6 +103,10 @@ Public Class FindTests
                    f.RadioButton7.Checked = True
                    f.searchBtn.PerformClick()
                    Assert.Equal({"差し上げ物／時計", "差し上げ物／食器"}, cards())
+                   ' お返し is searched too: 礼状 on the gifts given, 内祝い on the one received.
+                   f.ComboBox3.Text = "礼状 内祝い"
+                   f.searchBtn.PerformClick()
+                   Assert.Equal({"いただき物／", "差し上げ物／時計", "差し上げ物／食器"}, cards())
                    f.Close()
                End Sub)
     End Sub
