@@ -42,14 +42,16 @@ Public Class DialogTests
         Dim start As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PelriRaNX.exe") & """") With {.UseShellExecute = False}
         start.EnvironmentVariables("HOME") = home
         Using app As Process = Process.Start(start)
-            Dim window As String = ""
+            ' The login's buttons are mapped together; xdotool matches "OK" but not "キャンセル".
+            Dim okButton As String = ""
             For i As Integer = 1 To 100
-                window = XDo("search --name Ceremony").Trim()
-                If window <> "" Then Exit For
+                okButton = XDo("search --onlyvisible --name ^OK$").Trim()
+                If okButton <> "" Then Exit For
                 Threading.Thread.Sleep(200)
             Next
-            Assert.NotEqual("", window)
-            XDo("mousemove --window " & window.Split(CChar(vbLf))(0) & " 235 82 click 1")
+            Assert.NotEqual("", okButton)
+            ' キャンセル sits 96 pixels to the right of OK.
+            XDo("mousemove --window " & okButton.Split(CChar(vbLf))(0) & " 141 14 click 1")
             Dim ended As Boolean = app.WaitForExit(20000)
             If Not ended Then app.Kill()
             Assert.True(ended, "the program went on after the login was cancelled")
