@@ -88,6 +88,11 @@ Module Module1
         midashiSw = CShort(CInt(GetSetting("PelriRa", "Startup", "midashiSw", CStr(0))))
         loginFlag = CBool(GetSetting("PelriRa", "Startup", "loginFlag", CStr(False)))
         Password1 = (GetSetting("PelriRa", "Startup", "Password1", ""))
+        ' 環境設定で暗号化して保存したパスワードを戻す（以前の平文の設定はそのまま使う）
+        Try
+            Password1 = System.Text.Encoding.UTF8.GetString(Security.Cryptography.ProtectedData.Unprotect(Convert.FromBase64String(Password1), Nothing, Security.Cryptography.DataProtectionScope.CurrentUser))
+        Catch ex As Exception
+        End Try
 
         ' RGB returns a Win32 color value, so the default matches what FromWin32 expects.
         BaseColor = ColorTranslator.FromWin32(CInt(GetSetting("PelriRa", "Startup", "BaseColor", CStr(RGB(&H66, &H66, &H66)))))
@@ -175,11 +180,12 @@ Module Module1
         Dim NewImage As System.Drawing.Image
         If File.Exists(PhotoFile) Then
             Try
-                Dim fst As New FileStream(PhotoFile, FileMode.Open, FileAccess.Read)
-                orgImage = Drawing.Image.FromStream(fst, True, True)
-                fst.Close()
+                Using fst As New FileStream(PhotoFile, FileMode.Open, FileAccess.Read)
+                    orgImage = Drawing.Image.FromStream(fst, True, True)
+                End Using
                 AreaSize = PhotoSizeFitComp(orgImage, New Size(38, 21))
                 NewImage = New Drawing.Bitmap(orgImage, AreaSize)
+                orgImage.Dispose()
                 Return NewImage
             Catch ex As Exception
                 ' A file that exists but cannot be decoded gives the BadImage resource. A missing
@@ -203,9 +209,9 @@ Module Module1
 
         If File.Exists(photoFile) Then
             Try
-                Dim fst As New FileStream(photoFile, FileMode.Open, FileAccess.Read)
-                orgImage = Drawing.Image.FromStream(fst, True, True)
-                fst.Close()
+                Using fst As New FileStream(photoFile, FileMode.Open, FileAccess.Read)
+                    orgImage = Drawing.Image.FromStream(fst, True, True)
+                End Using
 
                 Dim PhotoR As New PhotoRotate
                 PhotoR.PhotoRotate(orgImage)
@@ -215,6 +221,7 @@ Module Module1
                 AreaSize = PhotoSizeFitComp(orgImage, New Size(iWidth, iHeight))
                 PicBox.Size = AreaSize
                 PicBox.Image = New Drawing.Bitmap(orgImage)
+                orgImage.Dispose()
                 PicBox.Location = New Point(imageLeft, imageTop)
                 ' The hand cursor appears only when a photo was loaded.
                 PicBox.Cursor = Cursors.Hand

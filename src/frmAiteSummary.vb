@@ -95,7 +95,7 @@ Friend Class frmAiteSummary
                     ' CeSファイルの読込み
                     YYYY = Mid(Path.GetFileName(FName), 4, 4)
                     If CeSsearchOK1(YYYY) = True Then
-                        Dim Stm As New FileStream(FName, FileMode.Open, FileAccess.Read)
+                        Using Stm As New FileStream(FName, FileMode.Open, FileAccess.Read)
                         While Stm.Position < Stm.Length
                             If CeSReadFunction(Stm) = True Then
                                 If CeSFileRec.CeSFlag = "0" Then
@@ -130,7 +130,7 @@ Friend Class frmAiteSummary
                                 End If
                             End If
                         End While
-                        Stm.Close()
+                        End Using
                     End If
                 End If
             Next
@@ -140,7 +140,7 @@ Friend Class frmAiteSummary
             For Each FName As String In Directory.GetFiles(ceremonyFolder)
                 If Strings.Left(Path.GetFileName(FName), 3) = "CeR" Then
                     ' CeRファイルの読込み
-                    Dim Stm As New FileStream(FName, FileMode.Open, FileAccess.Read)
+                    Using Stm As New FileStream(FName, FileMode.Open, FileAccess.Read)
                     While Stm.Position < Stm.Length
                         If CeRReadFunction(Stm) = True Then
                             If CeRFileRec.CeRFlag = "0" Then
@@ -175,7 +175,7 @@ Friend Class frmAiteSummary
                             End If
                         End If
                     End While
-                    Stm.Close()
+                    End Using
                 End If
             Next
         End If

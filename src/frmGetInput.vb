@@ -377,6 +377,10 @@ Friend Class frmGetInput
     Private Sub TextBox3_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox3.TextChanged
         If TextBox3.Text = "" Then
             Label21.Text = ""
+        ElseIf TextBox3.Text Like "*[!0-9]*" Then
+            ' 貼り付けで入った数字以外の文字は、キー入力と同じく受け付けない
+            Beep()
+            TextBox3.Text = System.Text.RegularExpressions.Regex.Replace(TextBox3.Text, "[^0-9]", "")
         Else
             ' The format puts a literal backslash before the grouped number, so 1234567 shows as
             ' "\1,234,567".

@@ -158,9 +158,12 @@ Friend Class frmPhotoSearch
     Private Sub searchBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles searchBtn.Click
         Me.Cursor = Cursors.WaitCursor
         frmMDIForm.ssLabel1.Text = ""
+        ' 検索中（DoEvents の間）は次の検索ボタンを受け付けない
+        searchBtn.Enabled = False
 
         doClearSub()
         photoSearchSub()
+        searchBtn.Enabled = True
         Me.Cursor = Cursors.Default
 
         ' Adds the search text to the autocomplete list only after the search has run.
@@ -242,6 +245,11 @@ Friend Class frmPhotoSearch
                                             ' Lets each card and the count paint as soon as it is
                                             ' found, instead of only after the scan ends.
                                             Application.DoEvents()
+                                            ' 表示中に画面が閉じられた場合は検索を打ち切る
+                                            If IsDisposed Then
+                                                stCeS1.Close()
+                                                Exit Sub
+                                            End If
                                         End If
                                     End If
                                 End If
@@ -304,6 +312,10 @@ Friend Class frmPhotoSearch
                                         GroupBox1(tCtr).Visible = True
                                         frmMDIForm.ssLabel1.Text = "検索結果：" & tCtr + 1 & "件"
                                         Application.DoEvents()
+                                        If IsDisposed Then
+                                            stCeR1.Close()
+                                            Exit Sub
+                                        End If
                                     End If
                                 End If
                             End If
@@ -471,6 +483,7 @@ Friend Class frmPhotoSearch
         If tCtr > 0 Then
             For ctr = 1 To GroupBox1.GetUpperBound(0)
                 lblDate(ctr).Dispose()
+                If PictureBox1(ctr).Image IsNot Nothing Then PictureBox1(ctr).Image.Dispose()
                 GroupBox1(ctr).Dispose()
                 PictureBox1(ctr).Dispose()
                 lblAite(ctr).Dispose()
@@ -544,7 +557,11 @@ Friend Class frmPhotoSearch
             lblRiyu(tCtr).Font = lblRiyu(0).Font
             lblRiyu(tCtr).Parent = GroupBox1(tCtr)
         End If
-        ' Index 0 is the designer card, so for it only the handlers are attached.
+        ' Index 0 is the designer card, so for it only the handlers are attached. It is reused by
+        ' every search, so the handlers attached by the last one are taken off first.
+        RemoveHandler PictureBox1(tCtr).MouseEnter, AddressOf PictureBox1_MouseEnter
+        RemoveHandler PictureBox1(tCtr).MouseLeave, AddressOf PictureBox1_MouseLeave
+        RemoveHandler PictureBox1(tCtr).MouseUp, AddressOf PictureBox1_MouseUp
         AddHandler PictureBox1(tCtr).MouseEnter, AddressOf PictureBox1_MouseEnter
         AddHandler PictureBox1(tCtr).MouseLeave, AddressOf PictureBox1_MouseLeave
         AddHandler PictureBox1(tCtr).MouseUp, AddressOf PictureBox1_MouseUp
@@ -594,7 +611,7 @@ Friend Class frmPhotoSearch
         ' Tabs in the stored text become line breaks on the card.
         lblAite(ii).Text = "相手先：" & Aite.Replace(vbTab, vbNewLine)
         lblRiyu(ii).Text = "　理由：" & Riyu.Replace(vbTab, vbNewLine)
-        ToolTip1.SetToolTip(lblRiyu(ii), Replace(Aite, vbTab, vbNewLine))
+        ToolTip1.SetToolTip(lblRiyu(ii), Replace(Riyu, vbTab, vbNewLine))
       End Sub
 
 
@@ -602,8 +619,11 @@ Friend Class frmPhotoSearch
         Try
             Using fs As New IO.FileStream(ImagePath, IO.FileMode.Open, IO.FileAccess.Read)
                 ' Returns Nothing on any failure, so that card shows no picture instead of
-                ' stopping the search.
-                Return Image.FromStream(fs, True, True)
+                ' stopping the search. A copy is returned, since the image read from the stream
+                ' needs the stream for as long as it lives.
+                Using img As Image = Image.FromStream(fs, True, True)
+                    Return New Bitmap(img)
+                End Using
             End Using
         Catch ex As Exception
             Return Nothing

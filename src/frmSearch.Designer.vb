@@ -359,7 +359,7 @@ Partial Class frmSearch
         'Column10
         '
         DataGridViewCellStyle8.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
-        DataGridViewCellStyle8.NullValue = "System.Drawing.Bitmap"
+        DataGridViewCellStyle8.NullValue = Nothing
         Me.Column10.DefaultCellStyle = DataGridViewCellStyle8
         Me.Column10.HeaderText = "写真"
         Me.Column10.Name = "Column10"

@@ -144,7 +144,7 @@ Friend Class frmSearch
                         ' Sent records are filtered by the year in the file name before the file
                         ' is opened. Received records are filtered per record instead.
                         If CeSsearchOK1(YYYY) Then
-                            Dim fs As New System.IO.FileStream(filename, System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                            Using fs As New System.IO.FileStream(filename, System.IO.FileMode.Open, System.IO.FileAccess.Read)
 
                             Do While fs.Position < fs.Length '催事記録ファイルの全レコードを処理する
                                 ' This captures the offset before the read, because reading a
@@ -180,7 +180,7 @@ Friend Class frmSearch
                                     End If
                                 End If
                             Loop
-                            fs.Close()
+                            End Using
                         End If
 
                     End If
@@ -213,7 +213,7 @@ Friend Class frmSearch
                         Dim riyuSave As String = Microsoft.VisualBasic.Mid(System.IO.Path.GetFileName(filename), 12, Microsoft.VisualBasic.Len(System.IO.Path.GetFileName(filename)) - 15)
 
                         ' いただいたレコードがあるときはフィル
-                        Dim fs1 As New System.IO.FileStream(filename, System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                        Using fs1 As New System.IO.FileStream(filename, System.IO.FileMode.Open, System.IO.FileAccess.Read)
                         Do While fs1.Position < fs1.Length ' いただいたレコードの全件を処理
                             Dim pDays1 As Integer = CInt(fs1.Position)
                             If MdGet.CeRReadFunction(fs1) = True Then '催事記録を１レコードファイルから読む
@@ -254,7 +254,7 @@ Friend Class frmSearch
                                 End If
                             End If
                         Loop
-                        fs1.Close()
+                        End Using
                     End If
                 Next filename
             End If

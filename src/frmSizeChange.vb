@@ -193,6 +193,9 @@ Public Class frmSizeChange
         Dim pWidth As Integer
         Dim pHeight As Integer
 
+        ' 前回の画像を解放してから作り直す
+        If curImage IsNot Nothing Then curImage.Dispose()
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         curImage = Nothing
         PictureBox1.Image = Nothing
 

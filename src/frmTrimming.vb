@@ -14,7 +14,7 @@ Public Class frmTrimming
     Private y1 As Integer = -1        'トリミング範囲左上座標y
     Private x2 As Integer = -1        'トリミング範囲右下座標x
     Private y2 As Integer = -1        'トリミング範囲右下座標y
-    Private Zooms As Integer = 100    'ズーム比
+    Private Zooms As Double = 100     'ズーム比
 
     ''' <summary>
     ''' This is True only when the dialog was closed with tsSave.
@@ -81,6 +81,8 @@ Public Class frmTrimming
         If y1 > 0 Then e.Graphics.FillRectangle(M, x1, 0, x2 - x1, y1)
         If y2 < PictureBox1.Height Then e.Graphics.FillRectangle(M, x1, y2, x2 - x1, PictureBox1.Height - y2)
         If x2 < PictureBox1.Width Then e.Graphics.FillRectangle(M, x2, 0, PictureBox1.Width - x2, PictureBox1.Height)
+        p.Dispose()
+        M.Dispose()
     End Sub
 
     Private Sub frmTrimming_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
@@ -296,13 +298,15 @@ Public Class frmTrimming
         Dim pSize As New TALNOREL_ClassLibrary.PhotoSizeFit
         pSize.PhotoSizeFit(curImage, PictureBox1, Panel1.Width - 4, Panel1.Height - 4)
 
-        ' Zooms is a whole percentage of the source width, and the crop scaling in mnTrimmingSub
-        ' depends on it. For example, a 2000-pixel-wide image fitted to 500 pixels gives 25.
-        Zooms = CInt(PictureBox1.Width * 100 / curImage.Width)  'キャプション表示用の表示倍率
+        ' Zooms is the percentage of the source width shown, and the crop scaling in mnTrimmingSub
+        ' depends on it. For example, a 2000-pixel-wide image fitted to 500 pixels gives 25, and
+        ' 3000 pixels fitted to 500 give 16.67 (shown rounded in the caption).
+        Zooms = PictureBox1.Width * 100 / curImage.Width  '表示倍率
         PictureBox1.Left = CInt((Panel1.Width - 4 - PictureBox1.Width) / 2) '画像の表示位置
         PictureBox1.Top = CInt((Panel1.Height - 4 - PictureBox1.Height) / 2) '画像の表示位置
         ' The preview holds a copy scaled by Zooms, so mouse coordinates on PictureBox1 map
-        ' one-to-one to preview pixels.
+        ' one-to-one to preview pixels. The previous preview is released first.
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = New Bitmap(curImage,
                                        CInt(curImage.Width * (Zooms / 100)),
                                        CInt(curImage.Height * (Zooms / 100)))
@@ -315,7 +319,7 @@ Public Class frmTrimming
         PictureBox3.Location = New Point(PictureBox1.Left + 2, PictureBox1.Bottom)
         PictureBox3.Size = New Size(CInt(PictureBox1.Width - 2 * perDpiX), 5)
 
-        ssLabel1.Text = "ズーム比 " & Zooms & "%"
+        ssLabel1.Text = "ズーム比 " & CInt(Zooms) & "%"
         ssLabel2.Text = "原画サイズ " & srcImage.Width & "×" & srcImage.Height
         ssLabel3.Text = "表示サイズﾞ " & PictureBox1.Width & "×" & PictureBox1.Height
         Label1.Text = "切り取る領域の左上隅から右下隅に向かってマウスでドラッグし、トリミング領域を指定して下さい"
@@ -331,7 +335,8 @@ Public Class frmTrimming
         y2 = -1
         ssLabel4.Text = ""
         ssLabel5.Text = ""
-        ' tsSave is left untouched, so an applied crop stays saveable after a cancel.
+        ' An applied crop stays saveable after a cancel; the original alone has nothing to save.
+        tsSave.Enabled = curImage IsNot srcImage
         tsExit.Enabled = True      'ＸＢＵＴＴＯＮ, "保存せずに閉じる"ボタン
         tsTrimming.Enabled = False 'ＸＢＵＴＴＯＮ, "トリミング実行"ボタン
         tsCancel.Enabled = False   'ＸＢＵＴＴＯＮ, "トリミングをキャンセル"ボタン

@@ -107,7 +107,24 @@ Public Class FindTests
                    f.ComboBox3.Text = "礼状 内祝い"
                    f.searchBtn.PerformClick()
                    Assert.Equal({"いただき物／", "差し上げ物／時計", "差し上げ物／食器"}, cards())
-                   f.Close()
+
+                   ' A second click, then a close, that come while the first card is being shown.
+                   Dim during As Action = Sub() f.searchBtn.PerformClick()
+                   Dim atFirstCard As EventHandler = Sub()
+                                                         If during IsNot Nothing AndAlso App.frmMDIForm.ssLabel1.Text = "検索結果：1件" Then
+                                                             f.BeginInvoke(during)
+                                                             during = Nothing
+                                                         End If
+                                                     End Sub
+                   AddHandler App.frmMDIForm.ssLabel1.TextChanged, atFirstCard
+                   f.searchBtn.PerformClick()
+                   Assert.Equal({"いただき物／", "差し上げ物／時計", "差し上げ物／食器"}, cards())
+                   Assert.Equal("検索結果：3件", App.frmMDIForm.ssLabel1.Text)
+                   during = Sub() f.Close()
+                   f.searchBtn.PerformClick()
+                   RemoveHandler App.frmMDIForm.ssLabel1.TextChanged, atFirstCard
+                   Assert.True(f.IsDisposed)
+                   Assert.Equal("検索結果：1件", App.frmMDIForm.ssLabel1.Text)
                End Sub)
     End Sub
 

@@ -99,7 +99,8 @@ Public Class GetTests
                    Dim f = App.frmGetInput
                    f.Show()
                    OpenCeremony(f, "CeR20240505結婚式")
-                   For Each g In {({"2024/05/03", "山田太郎", "30000", "", "1"}), ({"2024/05/01", "佐藤花子", "", "花瓶", "1"}), ({"2024/05/02", "鈴木一郎", "", "時計", ""})}
+                   ' The first amount is pasted with its comma and 円; only the digits are kept.
+                   For Each g In {({"2024/05/03", "山田太郎", "30,000円", "", "1"}), ({"2024/05/01", "佐藤花子", "", "花瓶", "1"}), ({"2024/05/02", "鈴木一郎", "", "時計", ""})}
                        f.DateTimePicker1.Value = CDate(g(0))
                        f.ComboBox1.Text = g(1)
                        f.TextBox3.Text = g(2)
@@ -168,19 +169,29 @@ Public Class GetTests
                    Assert.Same(f.PictureBox1.Image, f.PictureBox2.Image)
 
                    ' The frame is drawn on the preview; the crop is taken from the photo at the zoom shown.
-                   Dim zoom As Integer
+                   Dim shownWidth As Integer
+                   Dim saveable As Boolean
                    WhenOpen(Of PelriRa.NX.frmTrimming)(Sub(d)
-                                                           zoom = CInt(d.ssLabel1.Text.Replace("ズーム比 ", "").Replace("%", ""))
-                                                           Fire(d, "PictureBox1_MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 10, 20, 0))
-                                                           Fire(d, "PictureBox1_MouseMove", New MouseEventArgs(MouseButtons.Left, 0, 110, 70, 0))
-                                                           Fire(d, "PictureBox1_MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 110, 70, 0))
+                                                           shownWidth = d.PictureBox1.Width
+                                                           Dim drag = Sub()
+                                                                          Fire(d, "PictureBox1_MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 10, 20, 0))
+                                                                          Fire(d, "PictureBox1_MouseMove", New MouseEventArgs(MouseButtons.Left, 0, 110, 70, 0))
+                                                                          Fire(d, "PictureBox1_MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 110, 70, 0))
+                                                                      End Sub
+                                                           drag()
                                                            shown = d.ssLabel6.Text
                                                            Click(d, d.tsTrimming)
+                                                           ' A new frame, cancelled, leaves the crop applied and saveable.
+                                                           drag()
+                                                           Click(d, d.tsCancel)
+                                                           saveable = d.tsSave.Enabled
                                                            Click(d, d.tsSave)
                                                        End Sub, Sub() f.csPhotoTrim_Click(Nothing, EventArgs.Empty))
                    Assert.Equal("ﾄﾘﾐﾝｸﾞｻｲｽﾞ 100×50", shown)
-                   Assert.True(zoom < 100)
-                   Assert.Equal(New Size(CInt(100 * 100 / zoom), CInt(50 * 100 / zoom)), f.PictureBox1.Image.Size)
+                   Assert.True(saveable)
+                   ' The 900 pixels shown in shownWidth: the crop is the frame at that scale, unrounded.
+                   Assert.True(shownWidth < 900)
+                   Assert.Equal(New Size(CInt(100 * 900 / shownWidth), CInt(50 * 900 / shownWidth)), f.PictureBox1.Image.Size)
                    f.Close()
                End Sub)
     End Sub

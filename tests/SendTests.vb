@@ -31,7 +31,8 @@ Public Class SendTests
                    Dim f = App.frmSendInput
                    f.Show()
                    Pump()
-                   Enter(f, New Date(y, 1, 10), "佐藤花子", "結婚祝い", "30000", "")
+                   ' An amount pasted with its comma and 円 keeps only the digits.
+                   Enter(f, New Date(y, 1, 10), "佐藤花子", "結婚祝い", "30,000円", "")
                    Enter(f, New Date(y, 2, 20), "鈴木一郎", "出産祝い", "", "ベビー服", New Bitmap(40, 30))
                    Enter(f, New Date(y - 1, 12, 1), "高橋次郎", "お歳暮", "5000", "ハム")
 

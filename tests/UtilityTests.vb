@@ -66,6 +66,8 @@ Public Class UtilityTests
                    f.kosinBtn.PerformClick()
                    f.Close()
                    f.Dispose()
+                   ' The password is not kept in the settings as it was typed.
+                   Assert.DoesNotContain("ひみつ", GetSetting("PelriRa", "Startup", "Password1"))
 
                    registryGetSub()
                    Assert.Equal(Color.FromArgb(10, 20, 30).ToArgb(), BaseColor.ToArgb())

@@ -30,8 +30,7 @@ Namespace My
             ' process.
             RootFolderAssignSub()
 
-            ' Cere_Path can still be missing here, because a Yes at the missing-folder prompt
-            ' matches no case in RootFolderAssignSub. Skipping the reset avoids GetFiles throwing.
+            ' Skipping the reset for a missing Cere_Path avoids GetFiles throwing.
             If Directory.Exists(Cere_Path) Then
                 FileAttrResetSub(Cere_Path)
             End If
@@ -146,6 +145,8 @@ Namespace My
                                                             "起動を中止する場合は「キャンセル」をクリックして下さい。", MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel, "徒然Ceremony.NX")
 
                         Select Case msgResult
+                            Case vbYes
+                                Directory.CreateDirectory(Cere_Path) '現在のフォルダ名でルートフォルダを作成
                             Case vbCancel
                                 End
                             Case vbNo
