@@ -271,7 +271,7 @@ Module MdSend
 
         DGView.RowCount = 0
         If File.Exists(fName) Then
-            Dim fs As New FileStream(fName, FileMode.Open, FileAccess.Read)
+            Using fs As New FileStream(fName, FileMode.Open, FileAccess.Read)
             While fs.Position < fs.Length
                 Dim spos As Integer = fs.Position
                 If CeSReadFunction(fs) Then
@@ -295,7 +295,7 @@ Module MdSend
                     End If
                 End If
             End While
-            fs.Close()
+            End Using
         End If
 
         DGView.Sort(DGView.Columns(0), System.ComponentModel.ListSortDirection.Ascending)

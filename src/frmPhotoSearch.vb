@@ -199,7 +199,7 @@ Friend Class frmPhotoSearch
                         cerYMD = Mid(Path.GetFileName(pFile), 4, 4)
 
                         If CeSsearchOK1(cerYMD) = True Then
-                            Dim stCeS1 As New FileStream(pFile, FileMode.Open, FileAccess.Read)
+                            Using stCeS1 As New FileStream(pFile, FileMode.Open, FileAccess.Read)
                             While stCeS1.Position < stCeS1.Length
                                 ' The offset is taken before the read because the read moves
                                 ' Position past the record.
@@ -246,15 +246,12 @@ Friend Class frmPhotoSearch
                                             ' found, instead of only after the scan ends.
                                             Application.DoEvents()
                                             ' 表示中に画面が閉じられた場合は検索を打ち切る
-                                            If IsDisposed Then
-                                                stCeS1.Close()
-                                                Exit Sub
-                                            End If
+                                            If IsDisposed Then Exit Sub
                                         End If
                                     End If
                                 End If
                             End While
-                            stCeS1.Close()
+                            End Using
                         End If
                     End If
                 Next
@@ -282,7 +279,7 @@ Friend Class frmPhotoSearch
                         ' 20-character name, this takes the 5 characters starting at position 12.
                         tCeRRiyu = Mid(Path.GetFileName(pFile), 12, Len(Path.GetFileName(pFile)) - 15)
 
-                        Dim stCeR1 As New FileStream(pFile, FileMode.Open, FileAccess.Read)
+                        Using stCeR1 As New FileStream(pFile, FileMode.Open, FileAccess.Read)
                         While stCeR1.Position < stCeR1.Length
                             record = stCeR1.Position
 
@@ -312,15 +309,12 @@ Friend Class frmPhotoSearch
                                         GroupBox1(tCtr).Visible = True
                                         frmMDIForm.ssLabel1.Text = "検索結果：" & tCtr + 1 & "件"
                                         Application.DoEvents()
-                                        If IsDisposed Then
-                                            stCeR1.Close()
-                                            Exit Sub
-                                        End If
+                                        If IsDisposed Then Exit Sub
                                     End If
                                 End If
                             End If
                         End While
-                        stCeR1.Close()
+                        End Using
                     End If
                 Next
             End If

@@ -76,7 +76,7 @@ Public Class GetTests
                    AddCeremony(2, #2023-01-01#, "法事")
                    Dim f = App.frmGetInput
                    f.Show()
-                   f.TreeView1.SelectedNode = f.TreeView1.Nodes.Find("CeR20230000法事", True)(0)
+                   OpenCeremony(f, "CeR20230000法事")
                    WhenOpen(Of PelriRa.NX.frmGetDialog)(
                        Sub(d)
                            d.ComboBox1.SelectedItem = "2021"
