@@ -58,7 +58,7 @@ Module MdGet
     '******************************************************************************
     '　依頼記録書き込み処理
     '******************************************************************************
-    Public Sub CeRWriteSub( )
+    Public Sub CeRWriteSub()
         Dim fileNo As Integer
         Dim recCnt As Integer
 
@@ -72,9 +72,9 @@ Module MdGet
         CeRenCryptSub(fileBuf)
 
         'ファイルＩＯ
-        Seek(fileno, lof(fileno) + 1)
+        Seek(fileNo, LOF(fileNo) + 1)
         ' The preceding Seek to LOF + 1 makes this an append after the last record.
-        FilePut(fileNo, FileBuf)
+        FilePut(fileNo, fileBuf)
 
         recCnt = LOF(fileNo)
         FileClose(fileNo)
@@ -146,13 +146,13 @@ Module MdGet
             ReDim fileBuf(Len(CeRFileRec) - 1)
             Dim ln As Long
 
-            CeRfStream.Read(FileBuf, 0, FileBuf.Length)
+            CeRfStream.Read(fileBuf, 0, fileBuf.Length)
             '暗号化解除
-            For ln = 0 To FileBuf.Length - 1
+            For ln = 0 To fileBuf.Length - 1
                 ' XOR with &HFF is its own inverse, so this undoes CeRenCryptSub.
-                FileBuf(ln) = FileBuf(ln) Xor &HFF
+                fileBuf(ln) = fileBuf(ln) Xor &HFF
             Next
-            System.IO.File.WriteAllBytes(CeWorkFile, FileBuf)
+            System.IO.File.WriteAllBytes(CeWorkFile, fileBuf)
             ffreeNo = FreeFile()
             FileOpen(ffreeNo, CeWorkFile, OpenMode.Binary)
             FileGet(ffreeNo, CeRFileRec, 1)

@@ -31,7 +31,7 @@ Module MdSend
         <VBFixedString(40)> Public CeSMono As String '（品物）
         <VBFixedString(40)> Public CeSKaesi As String '（返し）
         <VBFixedString(200)> Public CeSBiko As String '（備考）
-        <VBFixedString(100)> Public CesFiller As String '（フィラー）
+        <VBFixedString(100)> Public CeSFiller As String '（フィラー）
     End Structure
 
 
@@ -232,7 +232,7 @@ Module MdSend
         CeSFileRec.CeSKaesi = frmSendInput.ComboBox4.Text
         CeSFileRec.CeSBiko = frmSendInput.TextBox6.Text
         ' The filler is set to spaces so unused bytes are written the same way every time.
-        CeSFileRec.CesFiller = Space(Len(CeSFileRec.CesFiller))
+        CeSFileRec.CeSFiller = Space(Len(CeSFileRec.CeSFiller))
 
     End Sub
 

@@ -114,23 +114,23 @@ Friend Class frmAiteHenkan
                                 ' Spaces and null characters are stripped so padded names compare
                                 ' equal. The conversion uses the same clean-up, so the names it
                                 ' matches are the ones listed here.
-                                Dim AI_No As String = Trim(CeSFileRec.CeSAite).Replace(vbNullChar, "")
+                                Dim aiteName As String = Trim(CeSFileRec.CeSAite).Replace(vbNullChar, "")
                                 ' The array stays Nothing until the first name is found, and
                                 ' IndexOf would fail on Nothing.
                                 If foundAite Is Nothing Then
                                     ix = -1
                                 Else
-                                    ix = Array.IndexOf(foundAite, AI_No)
+                                    ix = Array.IndexOf(foundAite, aiteName)
                                 End If
                                 If ix = -1 Then
                                     X = X + 1
                                     ' Both arrays grow together so that each name and its count
                                     ' share one index.
                                     ReDim Preserve foundAite(X), foundCount(X)
-                                    foundAite(X) = AI_No
+                                    foundAite(X) = aiteName
                                     foundCount(X) = 1
                                 Else
-                                    foundAite(ix) = AI_No
+                                    foundAite(ix) = aiteName
                                     foundCount(ix) += 1
                                 End If
                             End If
@@ -149,19 +149,19 @@ Friend Class frmAiteHenkan
                     Do Until fp.Position >= fp.Length
                         If CeRReadFunction(fp) = True Then
                             If CeRFileRec.CeRFlag = "0" Then
-                                Dim AI_No As String = Trim(CeRFileRec.CeRAite).Replace(vbNullChar, "")
+                                Dim aiteName As String = Trim(CeRFileRec.CeRAite).Replace(vbNullChar, "")
                                 If foundAite Is Nothing Then
                                     ix = -1
                                 Else
-                                    ix = Array.IndexOf(foundAite, AI_No)
+                                    ix = Array.IndexOf(foundAite, aiteName)
                                 End If
                                 If ix = -1 Then
                                     X = X + 1
                                     ReDim Preserve foundAite(X), foundCount(X)
-                                    foundAite(X) = AI_No
+                                    foundAite(X) = aiteName
                                     foundCount(X) = 1
                                 Else
-                                    foundAite(ix) = AI_No
+                                    foundAite(ix) = aiteName
                                     foundCount(ix) += 1
                                 End If
                             End If

@@ -231,7 +231,7 @@ Friend Class frmAiteSummary
     Private Sub CsvBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CsvBtn.Click
         Dim FName As String
         Dim txt As String
-        Dim YYYY As Integer
+        Dim RecCnt As Integer
         '
         If MsgBox("このウィンドウの内容を 拡張子「csv」に関連付いたエディタ に出力します。実行しますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "徒然Ceremony.NX") = MsgBoxResult.No Then
             Exit Sub
@@ -244,19 +244,18 @@ Friend Class frmAiteSummary
         Dim Sw As New System.IO.StreamWriter(FName, False, System.Text.Encoding.GetEncoding("Shift_Jis"))
         '内容を書き込む
         Sw.WriteLine("""相手先"",""差し上げ物"",""いただき物"",""合計回数"",""差し上げ物"",""いただき物"",""差し引き金額""")
-        ' YYYY here is the row index, not a year.
-        For YYYY = 0 To DataGridView1.RowCount - 1
+        For RecCnt = 0 To DataGridView1.RowCount - 1
             txt = ""
             ' The exported cells are the grid's formatted strings, so the CSV holds "1,234" and
             ' "\5,000" text, with blanks for zero.
-            txt = txt & convFunction1(CStr(DataGridView1.Item(0, YYYY).Value), False)
-            txt = txt & convFunction1(CStr(DataGridView1.Item(1, YYYY).Value), False)
-            txt = txt & convFunction1(CStr(DataGridView1.Item(2, YYYY).Value), False)
-            txt = txt & convFunction1(CStr(DataGridView1.Item(3, YYYY).Value), False)
-            txt = txt & convFunction1(CStr(DataGridView1.Item(4, YYYY).Value), False)
-            txt = txt & convFunction1(CStr(DataGridView1.Item(5, YYYY).Value), False)
+            txt = txt & convFunction1(CStr(DataGridView1.Item(0, RecCnt).Value), False)
+            txt = txt & convFunction1(CStr(DataGridView1.Item(1, RecCnt).Value), False)
+            txt = txt & convFunction1(CStr(DataGridView1.Item(2, RecCnt).Value), False)
+            txt = txt & convFunction1(CStr(DataGridView1.Item(3, RecCnt).Value), False)
+            txt = txt & convFunction1(CStr(DataGridView1.Item(4, RecCnt).Value), False)
+            txt = txt & convFunction1(CStr(DataGridView1.Item(5, RecCnt).Value), False)
             ' True is passed only for the final column of each line.
-            txt = txt & convFunction1(CStr(DataGridView1.Item(6, YYYY).Value), True)
+            txt = txt & convFunction1(CStr(DataGridView1.Item(6, RecCnt).Value), True)
             Sw.WriteLine(txt)
         Next
         '閉じる

@@ -136,7 +136,7 @@ Partial Friend Class frmConfiguration
         Me.Close()
     End Sub
 
-    Private Sub kosinbtn_Click(sender As Object, e As EventArgs) Handles kosinBtn.Click
+    Private Sub kosinBtn_Click(sender As Object, e As EventArgs) Handles kosinBtn.Click
         Dim errflg As Boolean = False       ' 不正
         Dim newRoot As Boolean = False      ' ルートフォルダを変更
 

@@ -199,10 +199,10 @@ Public Class frmGetDialog
             ' lNodeName is the current base name without ".dat". The data file is renamed first,
             ' then the folder with the same base name, if one exists.
             FileSystem.Rename(ceremonyFolder & "\" & lNodeName & ".dat", DialogName)
-            Dim yamlOrg As String = ceremonyFolder & "\" & lNodeName
-            Dim yamlNew As String = ceremonyFolder & "\CeR" & DateStr & TextBox1.Text
-            If IO.Directory.Exists(yamlOrg) Then
-                FileSystem.Rename(yamlOrg, yamlNew)
+            Dim photoFolderOrg As String = ceremonyFolder & "\" & lNodeName
+            Dim photoFolderNew As String = ceremonyFolder & "\CeR" & DateStr & TextBox1.Text
+            If IO.Directory.Exists(photoFolderOrg) Then
+                FileSystem.Rename(photoFolderOrg, photoFolderNew)
             End If
         End If
 

@@ -369,12 +369,12 @@ Friend Class frmGetInput
         aCompleteSetSub(ComboBox3, CeSKaesiHt)
     End Sub
 
-    Private Sub DateTimePicker2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicker1.ValueChanged
+    Private Sub DateTimePicker1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicker1.ValueChanged
         ' The tooltip shows the Japanese era year for the chosen date.
         ToolTip1.SetToolTip(DateTimePicker1, WarekiEditFunction("年", DateTimePicker1.Value))
     End Sub
 
-    Private Sub TextBox3_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox3.TextChanged
+    Private Sub TextBox3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox3.TextChanged
         If TextBox3.Text = "" Then
             Label21.Text = ""
         ElseIf TextBox3.Text Like "*[!0-9]*" Then

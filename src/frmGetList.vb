@@ -276,7 +276,7 @@ Friend Class frmGetList
     '---------------------------------------------------------------------------
     '　CSV出力ボタンイベント処理
     '---------------------------------------------------------------------------
-    Private Sub textBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles csvBtn.Click
+    Private Sub csvBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles csvBtn.Click
 
         If MsgBox("このウィンドウの内容を 拡張子「csv」に関連付いたエディタ に出力します。実行しますか？", _
                   MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "徒然Ceremony.NX") = vbNo Then

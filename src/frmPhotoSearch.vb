@@ -100,7 +100,7 @@ Friend Class frmPhotoSearch
         toolTipSub()
      End Sub
 
-    Private Sub frmSearchView_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmPhotoSearch_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         Dim Idx As Integer
         If LoadSw = True Then
             ' Every card is placed relative to the one before it, so all cards are placed again in
@@ -176,7 +176,7 @@ Friend Class frmPhotoSearch
         Dim record As Integer
         Dim cerYMD As String
         Dim pNumber As Integer
-        Dim imageFlePath As String
+        Dim imageFilePath As String
         Dim baseDate As DateTime
 
         ' Turns a full-width space into an ASCII space, so keywords typed with the IME are
@@ -214,9 +214,9 @@ Friend Class frmPhotoSearch
                                         ' must stay fixed-length.
                                         pNumber = Int(record / Len(CeSFileRec)) + 1
                                         baseDate = CDate(Trim(CeSFileRec.CeSYMD))
-                                        imageFlePath = CeSPhotoFilePath(baseDate.Year, pNumber)
+                                        imageFilePath = CeSPhotoFilePath(baseDate.Year, pNumber)
 
-                                        If File.Exists(imageFlePath) Then
+                                        If File.Exists(imageFilePath) Then
                                             tCtr = tCtr + 1
                                             ControlCreateSub(tCtr)
                                             ' Called after tCtr is raised, so the data arrays
@@ -233,7 +233,7 @@ Friend Class frmPhotoSearch
                                             tMono(tCtr) = Trim(CeSFileRec.CeSMono).Replace(Chr(0), "")
                                             tKaesi(tCtr) = Trim(CeSFileRec.CeSKaesi).Replace(Chr(0), "")
                                             tBiko(tCtr) = Trim(CeSFileRec.CeSBiko).Replace(Chr(0), "")
-                                            tpFileName(tCtr) = imageFlePath
+                                            tpFileName(tCtr) = imageFilePath
 
                                             photoDispSub(1, tCtr, tHizuke(tCtr), tpFileName(tCtr), tAite(tCtr), tMono(tCtr), tRiyu(tCtr))
                                             GroupBoxRePlaceSub(tCtr, Panel1, GroupBox1)
@@ -269,11 +269,11 @@ Friend Class frmPhotoSearch
                         Dim tD As String
                         tM = Mid(Path.GetFileName(pFile), 8, 2)
                         tD = Mid(Path.GetFileName(pFile), 10, 2)
-                        Dim tCeRHizuki As String
+                        Dim tCeRHizuke As String
                         ' A day part of "00" gives the year alone. Otherwise the result is
                         ' year/month/day taken from the name; for example, "2023", "01" and "15"
                         ' give "2023/01/15".
-                        tCeRHizuki = IIf(tD = 0, cerYMD, cerYMD & "/" & tM & "/" & tD)
+                        tCeRHizuke = IIf(tD = 0, cerYMD, cerYMD & "/" & tM & "/" & tD)
                         Dim tCeRRiyu As String
                         ' Drops the first 11 characters of the file name and the last 4. For a
                         ' 20-character name, this takes the 5 characters starting at position 12.
@@ -288,13 +288,13 @@ Friend Class frmPhotoSearch
                                 ' date and checked record by record.
                                 cerYMD = Microsoft.VisualBasic.Left(CeRFileRec.CeRYMD, 4)
                                 If CeRsearchOK2(cerYMD, tCeRRiyu) Then
-                                    imageFlePath = CeRPhotoFilePath(Int(record / Len(CeRFileRec)) + 1, CeRFileName)
-                                    If File.Exists(imageFlePath) Then
+                                    imageFilePath = CeRPhotoFilePath(Int(record / Len(CeRFileRec)) + 1, CeRFileName)
+                                    If File.Exists(imageFilePath) Then
                                         tCtr = tCtr + 1
                                         ControlCreateSub(tCtr)
                                         SaveAreaReDimSub()
                                         tSRKubun(tCtr) = 2
-                                        tSaijiBi(tCtr) = tCeRHizuki
+                                        tSaijiBi(tCtr) = tCeRHizuke
                                         tRiyu(tCtr) = tCeRRiyu
                                         tHizuke(tCtr) = Trim(CeRFileRec.CeRYMD)
                                         tAite(tCtr) = Trim(CeRFileRec.CeRAite).Replace(Chr(0), "")
@@ -302,9 +302,9 @@ Friend Class frmPhotoSearch
                                         tMono(tCtr) = Trim(CeRFileRec.CeRMono).Replace(Chr(0), "")
                                         tKaesi(tCtr) = Trim(CeRFileRec.CeRKaesi).Replace(Chr(0), "")
                                         tBiko(tCtr) = Trim(CeRFileRec.CeRBiko).Replace(Chr(0), "")
-                                        tpFileName(tCtr) = imageFlePath
+                                        tpFileName(tCtr) = imageFilePath
 
-                                        photoDispSub(2, tCtr, tHizuke(tCtr), imageFlePath, tAite(tCtr), tMono(tCtr), tCeRRiyu)
+                                        photoDispSub(2, tCtr, tHizuke(tCtr), imageFilePath, tAite(tCtr), tMono(tCtr), tCeRRiyu)
                                         GroupBoxRePlaceSub(tCtr, Panel1, GroupBox1)
                                         GroupBox1(tCtr).Visible = True
                                         frmMDIForm.ssLabel1.Text = "検索結果：" & tCtr + 1 & "件"
@@ -333,15 +333,15 @@ Friend Class frmPhotoSearch
     End Function
 
     Private Function CeSsearchOK2() As Boolean
-        Dim searchStr1 As String
-        searchStr1 = Trim(CeSFileRec.CeSRiyu)
+        Dim searchStr As String
+        searchStr = Trim(CeSFileRec.CeSRiyu)
         ' The fields are joined with tabs, so a keyword that holds no tab cannot match text
         ' running across two fields.
-        searchStr1 = searchStr1 & vbTab & Trim(CeSFileRec.CeSAite)
-        searchStr1 = searchStr1 & vbTab & Trim(CeSFileRec.CeSMono)
-        searchStr1 = searchStr1 & vbTab & Trim(CeSFileRec.CeSKaesi)
-        searchStr1 = searchStr1 & vbTab & Trim(CeSFileRec.CeSBiko)
-        Return searchEngine(ComboBox3.Text, searchStr1, IIf(RadioButton6.Checked, "AND", "OR"))
+        searchStr = searchStr & vbTab & Trim(CeSFileRec.CeSAite)
+        searchStr = searchStr & vbTab & Trim(CeSFileRec.CeSMono)
+        searchStr = searchStr & vbTab & Trim(CeSFileRec.CeSKaesi)
+        searchStr = searchStr & vbTab & Trim(CeSFileRec.CeSBiko)
+        Return searchEngine(ComboBox3.Text, searchStr, IIf(RadioButton6.Checked, "AND", "OR"))
     End Function
 
     Private Function CeRsearchOK2(ByRef YYYY As String, ByRef riyuSave As String) As Boolean
@@ -349,13 +349,13 @@ Friend Class frmPhotoSearch
             If YYYY < ComboBox1.Text Then Return False
             If YYYY > ComboBox2.Text Then Return False
         End If
-        Dim searchStr1 As String
-        searchStr1 = Trim(riyuSave)
-        searchStr1 = searchStr1 & vbTab & Trim(CeRFileRec.CeRAite)
-        searchStr1 = searchStr1 & vbTab & Trim(CeRFileRec.CeRMono)
-        searchStr1 = searchStr1 & vbTab & Trim(CeRFileRec.CeRKaesi)
-        searchStr1 = searchStr1 & vbTab & Trim(CeRFileRec.CeRBiko)
-        Return searchEngine(ComboBox3.Text, searchStr1, IIf(RadioButton6.Checked, "AND", "OR"))
+        Dim searchStr As String
+        searchStr = Trim(riyuSave)
+        searchStr = searchStr & vbTab & Trim(CeRFileRec.CeRAite)
+        searchStr = searchStr & vbTab & Trim(CeRFileRec.CeRMono)
+        searchStr = searchStr & vbTab & Trim(CeRFileRec.CeRKaesi)
+        searchStr = searchStr & vbTab & Trim(CeRFileRec.CeRBiko)
+        Return searchEngine(ComboBox3.Text, searchStr, IIf(RadioButton6.Checked, "AND", "OR"))
 
     End Function
 
@@ -592,8 +592,8 @@ Friend Class frmPhotoSearch
         Dim image1 As Image
         Dim monox As String
         image1 = LoadImage(filePath)
-        Dim cs5 As New PhotoSizeFit
-        cs5.PhotoSizeFit(image1, PictureBox1(ii), PicBox1Width, PicBox1Height)
+        Dim pSize As New PhotoSizeFit
+        pSize.PhotoSizeFit(image1, PictureBox1(ii), PicBox1Width, PicBox1Height)
         PictureBox1(ii).Image = image1
 
         PictureBox1(tCtr).Location = New Point(PictureBox1(0).Left, PictureBox1(0).Top)

@@ -385,7 +385,7 @@ Friend Class frmSearch
     ' 引数   ：sender, e
     ' 戻り値 ：なし
     '+++++++++++++++++++++++++++++++++++++++++++++++++
-    Private Sub textBtn_Click(sender As Object, e As EventArgs) Handles csvBtn.Click
+    Private Sub csvBtn_Click(sender As Object, e As EventArgs) Handles csvBtn.Click
         Dim rec As String '１行の編集用
         Dim recOrg As String
 

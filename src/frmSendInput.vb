@@ -98,7 +98,7 @@ Friend Class frmSendInput
         ToolTip1.SetToolTip(DateTimePicker1, WarekiEditFunction("年", DateTimePicker1.Value))
     End Sub
 
-    Private Sub TextBox3_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox3.TextChanged
+    Private Sub TextBox3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox3.TextChanged
         If TextBox3.Text = "" Then
             Label21.Text = ""
         ElseIf TextBox3.Text Like "*[!0-9]*" Then

@@ -5,7 +5,7 @@ Public Class frmSizeChange
     Public ReadOnly Property updateLink() As Boolean
         Get
             ' True only when the dialog was closed with tsSave.
-            Return picUpdate3
+            Return UpdateFlag
         End Get
     End Property
 
@@ -22,7 +22,7 @@ Public Class frmSizeChange
     End Property
 
     Private loadSw As Boolean
-    Private picUpdate3 As Boolean
+    Private UpdateFlag As Boolean
     Private MeWidthIni As Integer
 
     ' コントロールの位置および大きさ
@@ -38,7 +38,7 @@ Public Class frmSizeChange
         Dim cnt As Integer
 
         loadSw = False
-        picUpdate3 = False
+        UpdateFlag = False
 
         MeWidthIni = Me.ClientSize.Width
 
@@ -94,7 +94,7 @@ Public Class frmSizeChange
 
     Private Sub frmSizeChange_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ' tsSave being enabled means there are unsaved edits, so a save-close skips the prompt.
-        If picUpdate3 = False Then
+        If UpdateFlag = False Then
             If tsSave.Enabled = True Then
                 If MsgBox("更新されている可能性があります。保存せずに終了してもいいですか？", MsgBoxStyle.YesNo, "徒然Diary.NX") = MsgBoxResult.No Then
                     e.Cancel = True
@@ -110,7 +110,7 @@ Public Class frmSizeChange
             Case "tsExit"
                 Me.Close()
             Case "tsSave"
-                picUpdate3 = True
+                UpdateFlag = True
                 Me.Close()
 
             Case "tsSmall"
