@@ -2,7 +2,6 @@ Option Explicit On
 
 Imports System.IO
 Imports Microsoft.VisualBasic.FileIO.FileSystem
-Imports TRZR_ClassLibrary.PublicFunctions
 
 Module MdGet
     Public CeRFileRec As ceremonyRcvRecTemplate '依頼記録Ｒec項目定義

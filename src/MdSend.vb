@@ -2,7 +2,6 @@ Option Explicit On
 
 Imports System.IO
 Imports Microsoft.VisualBasic.FileIO.FileSystem
-Imports TRZR_ClassLibrary.PublicFunctions
 
 
 ''' <summary>
@@ -43,7 +42,7 @@ Module MdSend
         ' extension.
         Return ceremonyFolder & "\CeS" & YYYY
     End Function
-    Public Function CeSPhotoFilePath(YYYY As String, recPos As Integer)
+    Public Function CeSPhotoFilePath(YYYY As String, recPos As Integer) As String
         ' For example, record 3 maps to "<folder>\CeS<year>\3.jpg".
         Return CeSPhotoFolderPath(YYYY) & "\" & recPos & ".jpg"
     End Function

@@ -83,11 +83,11 @@ Module Module1
 
 
     Public Sub registryGetSub()
-        Cere_Path = (GetSetting("PelriRa", "Startup", "PATH", ""))
+        Cere_Path = GetSetting("PelriRa", "Startup", "PATH", "")
         ' CInt and CBool throw if the stored setting is not a valid number or Boolean.
-        midashiSw = CShort(CInt(GetSetting("PelriRa", "Startup", "midashiSw", CStr(0))))
-        loginFlag = CBool(GetSetting("PelriRa", "Startup", "loginFlag", CStr(False)))
-        Password1 = (GetSetting("PelriRa", "Startup", "Password1", ""))
+        midashiSw = CShort(GetSetting("PelriRa", "Startup", "midashiSw", "0"))
+        loginFlag = CBool(GetSetting("PelriRa", "Startup", "loginFlag", "False"))
+        Password1 = GetSetting("PelriRa", "Startup", "Password1", "")
         ' 環境設定で暗号化して保存したパスワードを戻す（以前の平文の設定はそのまま使う）
         Try
             Password1 = System.Text.Encoding.UTF8.GetString(Security.Cryptography.ProtectedData.Unprotect(Convert.FromBase64String(Password1), Nothing, Security.Cryptography.DataProtectionScope.CurrentUser))
@@ -325,8 +325,8 @@ Module Module1
     Public Sub PicShadowSetSub(ByVal ImageExist As Boolean, ByRef PicBox As PictureBox, ByRef RightShadow As PictureBox, ByRef BottomShadow As PictureBox, ByVal wSize As Integer)
         If ImageExist Then
             ' The shadow is offset 3 pixels. With wSize 5 it is shortened by one DPI-scaled unit.
-            RightShadow.Bounds = New System.Drawing.Rectangle(PicBox.Right, PicBox.Top + 3, wSize, PicBox.Height - (Microsoft.VisualBasic.IIf(wSize = 5, 1, 0) * perDpiY))
-            BottomShadow.Bounds = New System.Drawing.Rectangle(PicBox.Left + 3, PicBox.Bottom, PicBox.Width - (Microsoft.VisualBasic.IIf(wSize = 5, 1, 0) * perDpiX), wSize)
+            RightShadow.Bounds = New System.Drawing.Rectangle(PicBox.Right, PicBox.Top + 3, wSize, PicBox.Height - (IIf(wSize = 5, 1, 0) * perDpiY))
+            BottomShadow.Bounds = New System.Drawing.Rectangle(PicBox.Left + 3, PicBox.Bottom, PicBox.Width - (IIf(wSize = 5, 1, 0) * perDpiX), wSize)
             RightShadow.Visible = True
             BottomShadow.Visible = True
         Else

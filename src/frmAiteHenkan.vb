@@ -92,8 +92,8 @@ Friend Class frmAiteHenkan
     ''' lists.
     ''' </summary>
     Public Sub AiteComboSetSub()
-        Dim foundAite() As String
-        Dim foundCount() As Integer
+        Dim foundAite() As String = Nothing
+        Dim foundCount() As Integer = Nothing
         Dim X As Integer = -1
         Dim ix As Integer
 

@@ -49,7 +49,7 @@ Friend Class frmAiteSummary
     '
     Private Sub RadioButton1_2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged, RadioButton2.CheckedChanged
         ' The year choices apply only when the "指定" option is selected.
-        ComboBox1.Enabled = CBool(IIf(RadioButton2.Checked, True, False))
+        ComboBox1.Enabled = RadioButton2.Checked
         ComboBox2.Enabled = ComboBox1.Enabled
     End Sub
     '
@@ -79,7 +79,6 @@ Friend Class frmAiteSummary
         Dim TempAiteGetCnt() As Integer = Nothing
         Dim TempAiteGetKin() As Integer = Nothing
         Dim TempAiteIx As Integer
-        Dim TempAiteSw As Boolean
         Dim YYYY As String
         Dim RecCnt As Integer
         '

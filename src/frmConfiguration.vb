@@ -206,7 +206,7 @@ Partial Friend Class frmConfiguration
                 SaveSetting("PelriRa", "Startup", "loginFlag", CStr(Check5.CheckState))
 
                 ' パスワード（この利用者だけが戻せるように暗号化して保存）
-                SaveSetting("PelriRa", "Startup", "Password1", Convert.ToBase64String(Security.Cryptography.ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(Text6.Text()), Nothing, Security.Cryptography.DataProtectionScope.CurrentUser)))
+                SaveSetting("PelriRa", "Startup", "Password1", Convert.ToBase64String(Security.Cryptography.ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(Text6.Text), Nothing, Security.Cryptography.DataProtectionScope.CurrentUser)))
                 ' ↑レジストリ書き込み
 
                 registryGetSub()        ' レジストリ読込

@@ -112,7 +112,7 @@ Public Class frmGetDialog
         ' save skips the prompt.
         If updateFlag = False Then
             If updateBtn.Enabled = True Then
-                If MsgBox("更新されています。保存せずに終了してもいいですか？", CType(vbYesNo + vbQuestion, MsgBoxStyle), "徒然Ceremony.NX") = vbNo Then
+                If MsgBox("更新されています。保存せずに終了してもいいですか？", vbYesNo + vbQuestion, "徒然Ceremony.NX") = vbNo Then
                     e.Cancel = True
                 End If
             End If
@@ -167,14 +167,14 @@ Public Class frmGetDialog
         Dim DateStr As String
 
         If TextBox1.Text = "" Then
-            MsgBox("冠婚葬祭の名称を入力して下さい", CType(vbCritical + vbMsgBoxSetForeground, MsgBoxStyle), "徒然Ceremony.NX")
+            MsgBox("冠婚葬祭の名称を入力して下さい", vbCritical + vbMsgBoxSetForeground, "徒然Ceremony.NX")
             TextBox1.Focus()
             Exit Sub
         End If
 
         Dim errChr() As Char = Path.GetInvalidFileNameChars.Union("\/:*?""<>|").ToArray
         If TextBox1.Text.IndexOfAny(errChr) <> -1 Then
-            MsgBox("名称に不適当な文字（/*;:,\<>?|""など）が含まれています", CType(vbCritical + vbMsgBoxSetForeground, MsgBoxStyle), "徒然Ceremony.NX")
+            MsgBox("名称に不適当な文字（/*;:,\<>?|""など）が含まれています", vbCritical + vbMsgBoxSetForeground, "徒然Ceremony.NX")
             TextBox1.Focus()
             Exit Sub
 
@@ -186,7 +186,7 @@ Public Class frmGetDialog
         ' Any existing file with the same date and name is refused, including the entry's own
         ' current file when neither was changed.
         If File.Exists(DialogName) Then
-            MsgBox("指定した日付・冠婚葬祭名は登録済みです", CType(vbCritical + vbMsgBoxSetForeground, MsgBoxStyle), "徒然Ceremony.NX")
+            MsgBox("指定した日付・冠婚葬祭名は登録済みです", vbCritical + vbMsgBoxSetForeground, "徒然Ceremony.NX")
             TextBox1.Focus()
             Exit Sub
         End If

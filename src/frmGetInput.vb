@@ -405,11 +405,11 @@ Friend Class frmGetInput
     '入力ボタンの処理
     Private Sub enterBtn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles enterBtn.Click
         If ComboBox1.Text = "" Then
-            MsgBox("相手先を入力して下さい", CType(MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, MsgBoxStyle), "徒然Ceremony.NX")
+            MsgBox("相手先を入力して下さい", MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, "徒然Ceremony.NX")
             Exit Sub
         End If
         If TextBox3.Text = "" And ComboBox2.Text = "" Then
-            MsgBox("金額と品物のいずれか、あるいは両方を入力して下さい", CType(MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, MsgBoxStyle), "徒然Ceremony.NX")
+            MsgBox("金額と品物のいずれか、あるいは両方を入力して下さい", MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, "徒然Ceremony.NX")
             Exit Sub
         End If
         '
@@ -544,7 +544,7 @@ Friend Class frmGetInput
     Private Sub closeBtn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles closeBtn.Click
         ' Closing is refused while any field holds text, so a half-typed entry is not lost.
         If ComboBox1.Text <> "" Or TextBox3.Text <> "" Or ComboBox2.Text <> "" Or ComboBox3.Text <> "" Or TextBox6.Text <> "" Then
-            MsgBox("入力途中のためこのボタンをクリックすることはできません", CType(MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, MsgBoxStyle), "徒然Ceremony.NX")
+            MsgBox("入力途中のためこのボタンをクリックすることはできません", MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, "徒然Ceremony.NX")
             Exit Sub
         End If
 
@@ -613,7 +613,7 @@ Friend Class frmGetInput
 
             Dim fileExt As String = System.IO.Path.GetExtension(filedlg.FileName).ToLower
             If fileExt <> ".jpg" And fileExt <> ".bmp" And fileExt <> ".png" Then
-                MsgBox("写真として扱えないファイルが選択されました", CType(MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, MsgBoxStyle), "徒然Ceremony.NX")
+                MsgBox("写真として扱えないファイルが選択されました", MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, "徒然Ceremony.NX")
                 Exit Sub
             End If
 
@@ -739,8 +739,7 @@ Friend Class frmGetInput
         DataGridView1.ClearSelection()
 
 
-        Dim f As frmMDIForm = frmMDIForm
-        f.ssLabel1.Text = "登録件数：" & j
+        frmMDIForm.ssLabel1.Text = "登録件数：" & j
         'マウスポインターを元に戻す
         Cursor = Cursors.Default
 

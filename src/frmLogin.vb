@@ -8,7 +8,7 @@ Public Class frmLogin
 
     Private Sub okBtn_Click(sender As Object, e As EventArgs) Handles okBtn.Click
         If TextBox1.Text <> Password1 Then
-            MsgBox("パスワードが違います", CType(vbCritical + vbMsgBoxSetForeground, MsgBoxStyle), "徒然Ceremony.NX")
+            MsgBox("パスワードが違います", vbCritical + vbMsgBoxSetForeground, "徒然Ceremony.NX")
             TextBox1.SelectAll()
             TextBox1.Focus()
             Exit Sub

@@ -1,7 +1,5 @@
 Friend Class frmMDIForm
 
-    Private WindowStateSave As Integer = 0  '現在のウィンドウの状態を保存
-
     'フォームの読込部
     Private Sub frmMDIForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
@@ -94,8 +92,8 @@ Friend Class frmMDIForm
         MenuEnabledSub(CurrentView)
 
         'ウィンドウサイズの設定
-        Top = CInt(GetSetting("PelriRa", "Startup", "MDITop", CStr(0)))
-        Left = CInt(GetSetting("PelriRa", "Startup", "MDILeft", CStr(0)))
+        Top = CInt(GetSetting("PelriRa", "Startup", "MDITop", "0"))
+        Left = CInt(GetSetting("PelriRa", "Startup", "MDILeft", "0"))
         Width = CInt(GetSetting("PelriRa", "Startup", "MDIWidth", CStr(Me.Width)))
         Height = CInt(GetSetting("PelriRa", "Startup", "MDIHeight", CStr(Me.Height)))
 
@@ -389,8 +387,6 @@ Friend Class frmMDIForm
 
     'ウィンドウのサイズを保存
     Private Sub WindowSizeSaveSub()
-
-        WindowStateSave = CInt(Me.WindowState)
 
         ' Bounds are stored only in the Normal state (0), so a maximized or minimized window never
         ' overwrites the last restorable size.

@@ -137,7 +137,7 @@ Friend Class frmPhotoSearch
 
     Private Sub RadioButton4_5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton4.CheckedChanged, RadioButton5.CheckedChanged
         ' Both year lists are enabled only while the range option is chosen.
-        ComboBox1.Enabled = IIf(RadioButton5.Checked = True, True, False)
+        ComboBox1.Enabled = RadioButton5.Checked
         ComboBox2.Enabled = ComboBox1.Enabled
     End Sub
 

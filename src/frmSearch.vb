@@ -1,6 +1,6 @@
 Option Explicit On
 
-#Disable Warning BC42105, BC42105, BC42106, BC42106, BC42105, BC42105, BC42105, BC42105 ' 関数 から値が返されないことがあります。
+#Disable Warning BC42105, BC42106 ' 関数 から値が返されないことがあります。
 ''' <summary>
 ''' This search screen reads both sent (CeS) and received (CeR) record files from the ceremony
 ''' folder into one grid.
@@ -81,7 +81,7 @@ Friend Class frmSearch
     Private Sub RadioButton1_2_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton1.CheckedChanged, RadioButton2.CheckedChanged, RadioButton5.CheckedChanged, RadioButton6.CheckedChanged, RadioButton7.CheckedChanged
         ' The year range is editable only when "指定" is chosen. Every radio button in the type and
         ' range groups re-runs this.
-        ComboBox1.Enabled = CBool(IIf(RadioButton2.Checked, True, False))
+        ComboBox1.Enabled = RadioButton2.Checked
         ComboBox2.Enabled = ComboBox1.Enabled
     End Sub
 
@@ -89,7 +89,7 @@ Friend Class frmSearch
         If ComboBox1.Text <> "" Then
             ' The tooltip shows the chosen year in the Japanese era format, built from January 1
             ' of that year.
-            ToolTip1.SetToolTip(ComboBox1, Module1.WarekiEditFunction("年", CDate(ComboBox1.Text + ("/01/01"))))
+            ToolTip1.SetToolTip(ComboBox1, Module1.WarekiEditFunction("年", CDate(ComboBox1.Text + "/01/01")))
         End If
     End Sub
 
@@ -120,7 +120,7 @@ Friend Class frmSearch
     ''' </summary>
     Private Sub searchSub()
         ' 全角スペースをスペースに置き換え
-        ComboBox3.Text = Replace((ComboBox3.Text), "　", " ")
+        ComboBox3.Text = Replace(ComboBox3.Text, "　", " ")
 
         ' The previous results are cleared before refilling. The row counter m starts at 0 and
         ' grows by one row for each match.
@@ -173,8 +173,8 @@ Friend Class frmSearch
                                         ' stream offset taken before the read is divided by the
                                         ' record length, then 1 is added. For example, with a
                                         ' 200-byte record, offset 400 gives position 3.
-                                        pDays = CInt(Int(((Int(pDays) / Len(MdSend.CeSFileRec)) + 1))) '写真ファイル１枚目の位置
-                                        pFileName = MdSend.CeSPhotoFilePath(CStr(CDate((Trim(CeSFileRec.CeSYMD))).Year), pDays)
+                                        pDays = Int(pDays / Len(MdSend.CeSFileRec)) + 1 '写真ファイル１枚目の位置
+                                        pFileName = MdSend.CeSPhotoFilePath(CStr(CDate(Trim(CeSFileRec.CeSYMD)).Year), pDays)
                                         DataGridView1(6, m - 1).Value = PhotoThumbsDispFunction(pFileName)
                                         DataGridView1(6, m - 1).Tag = pDays
                                     End If
@@ -240,7 +240,7 @@ Friend Class frmSearch
                                         ' This follows the same rule as sent records: offset
                                         ' divided by the record length, plus 1, gives this
                                         ' record's photo position within its own CeR file.
-                                        pDays = CInt((Int(pDays1 / Len(CeRFileRec)) + 1)) '写真ファイル１枚目の位置
+                                        pDays = Int(pDays1 / Len(CeRFileRec)) + 1 '写真ファイル１枚目の位置
                                         pFileName = CeRPhotoFilePath(pDays, CeRFileName) '一枚目の写真ファイル名
                                         DataGridView1(6, m - 1).Value = PhotoThumbsDispFunction(pFileName) 'オブジェクトに写真を表示
                                         DataGridView1(6, m - 1).Tag = pDays '写真の位置（N枚目）を保存
@@ -300,7 +300,7 @@ Friend Class frmSearch
         riyuSave &= vbTab & Trim(CeSFileRec.CeSMono) '品物
         riyuSave &= vbTab & Trim(CeSFileRec.CeSKaesi) 'お返し
         riyuSave &= vbTab & Trim(CeSFileRec.CeSBiko) '備考
-        Return Module1.searchEngine(CStr(ComboBox3.Text), riyuSave, CStr(IIf(RadioButton3.Checked, "AND", "OR")))
+        Return Module1.searchEngine(ComboBox3.Text, riyuSave, CStr(IIf(RadioButton3.Checked, "AND", "OR")))
     End Function
 
 
@@ -326,7 +326,7 @@ Friend Class frmSearch
         sText &= vbTab & Trim(MdGet.CeRFileRec.CeRBiko) '備考
 
         ' 検索テキストを判定
-        Return Module1.searchEngine(CStr(ComboBox3.Text), sText, CStr(IIf(RadioButton3.Checked, "AND", "OR")))
+        Return Module1.searchEngine(ComboBox3.Text, sText, CStr(IIf(RadioButton3.Checked, "AND", "OR")))
     End Function
 
     '+++++++++++++++++++++++++++++++++++++++++++++++++
@@ -361,7 +361,7 @@ Friend Class frmSearch
                 Dim YYYY As String = CStr(CDate(.Item(2, e.RowIndex).Value).Year)
                 ' The photo path for a sent record needs the year of its gift date plus the record
                 ' position stored in the photo cell's Tag.
-                PopupForm.pFileNameLink = CStr(MdSend.CeSPhotoFilePath(YYYY, CInt(.Item(6, e.RowIndex).Tag)))
+                PopupForm.pFileNameLink = MdSend.CeSPhotoFilePath(YYYY, CInt(.Item(6, e.RowIndex).Tag))
             Else
                 ' いただいたもの
                 Dim CeRFileName As String = CStr(.Item(0, e.RowIndex).Tag)

@@ -135,11 +135,11 @@ Friend Class frmSendInput
     '入力ボタンの処理
     Private Sub enterBtn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles enterBtn.Click
         If ComboBox1.Text = "" Then
-            MsgBox("相手先を入力して下さい", CType(MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, MsgBoxStyle), "徒然Ceremony.NX")
+            MsgBox("相手先を入力して下さい", MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, "徒然Ceremony.NX")
             Exit Sub
         End If
         If TextBox3.Text = "" And ComboBox3.Text = "" Then
-            MsgBox("金額と品物のいずれか、あるいは両方を入力して下さい", CType(MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, MsgBoxStyle), "徒然Ceremony.NX")
+            MsgBox("金額と品物のいずれか、あるいは両方を入力して下さい", MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, "徒然Ceremony.NX")
             Exit Sub
         End If
         '
@@ -245,7 +245,7 @@ Friend Class frmSendInput
 
             Dim fileExt As String = System.IO.Path.GetExtension(filedlg.FileName).ToLower
             If fileExt <> ".jpg" And fileExt <> ".bmp" And fileExt <> ".png" Then
-                MsgBox("写真として扱えないファイルが選択されました", CType(MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, MsgBoxStyle), "徒然Ceremony.NX")
+                MsgBox("写真として扱えないファイルが選択されました", MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, "徒然Ceremony.NX")
                 Exit Sub
             End If
 

@@ -23,10 +23,7 @@ Public Class frmSizeChange
 
     Private loadSw As Boolean
     Private UpdateFlag As Boolean
-    Private MeWidthIni As Integer
 
-    ' コントロールの位置および大きさ
-    Private p1sw, p1sh As Integer
     Private kakudo As Short
     Private slSize As Double
     Private pZoom As Short
@@ -39,8 +36,6 @@ Public Class frmSizeChange
 
         loadSw = False
         UpdateFlag = False
-
-        MeWidthIni = Me.ClientSize.Width
 
         PictureBox1.SizeMode = PictureBoxSizeMode.AutoSize
 
@@ -71,7 +66,7 @@ Public Class frmSizeChange
             End If
         Next
 
-        Combo1.Text = CStr(CInt(pZoomIni)) & "%"
+        Combo1.Text = CStr(pZoomIni) & "%"
 
         slSize = 100
         kakudo = 0
@@ -151,8 +146,8 @@ Public Class frmSizeChange
         paintSub()
 
         ' Each button is disabled once its limit is reached.
-        tsLarge.Enabled = CBool(IIf(slSize < 200, True, False))
-        tsSmall.Enabled = CBool(IIf(slSize > 30, True, False))
+        tsLarge.Enabled = slSize < 200
+        tsSmall.Enabled = slSize > 30
 
         tsSave.Enabled = True
     End Sub
@@ -170,7 +165,7 @@ Public Class frmSizeChange
         ' photo as edited.
         If loadSw Then
             ' Drops the trailing "%" to get the zoom number.
-            pZoom = CShort(CInt(Strings.Left(Combo1.Text, Len(Combo1.Text) - 1)))
+            pZoom = CShort(Strings.Left(Combo1.Text, Len(Combo1.Text) - 1))
             paintSub()
             tsSave.Enabled = True
         End If
@@ -179,7 +174,7 @@ Public Class frmSizeChange
     Private Sub mnOriginalSub()
         slSize = 100
         pZoom = pZoomIni
-        Combo1.Text = CStr(CInt(pZoomIni)) & "%"
+        Combo1.Text = CStr(pZoomIni) & "%"
         kakudo = 0
 
         paintSub()

@@ -110,7 +110,7 @@ Namespace My
                 ' the program.
                 Dim driveObj As DriveInfo = My.Computer.FileSystem.GetDriveInfo(Cere_Path)
 
-                If driveObj.IsReady = Not True Then
+                If Not driveObj.IsReady Then
                     Dim msgResult As MsgBoxResult = MsgBox("ルートフォルダがあるドライブ（" & Left(driveObj.ToString, 2) & "）" & "が利用可能な状態ではありません" & ControlChars.CrLf & ControlChars.CrLf &
                                                "他のフォルダをルートフォルダとして割り当てる場合は「はい」、" & ControlChars.CrLf &
                                                           "起動を中止する場合は「いいえ」をクリックして下さい。", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "徒然Ceremony.NX")
