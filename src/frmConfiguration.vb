@@ -27,7 +27,7 @@ Partial Friend Class frmConfiguration
         Text6.Text = Password1          ' 新パスワード
         Text8.Text = Password1          ' 新パスワード(確認用)
 
-        If Check5.CheckState = 0 Then
+        If Check5.CheckState = CheckState.Unchecked Then
             Text6.Visible = False
             Text8.Visible = False
             Label4.Visible = False
@@ -143,7 +143,7 @@ Partial Friend Class frmConfiguration
         ' ↓パスワードのチェック
         If Check5.CheckState = CheckState.Checked Then
             If Text6.Text <> Text8.Text Then
-                MsgBox("パスワードに誤りがあります", 16, "徒然Ceremony.NX")
+                MsgBox("パスワードに誤りがあります", vbCritical, "徒然Ceremony.NX")
                 errflg = True
             End If
         End If
@@ -153,7 +153,7 @@ Partial Friend Class frmConfiguration
             newRoot = False
             If LCase(folderName) <> LCase(Cere_Path) Then
                 If Not IO.Directory.Exists(folderName) Then
-                    MsgBox("指定したフォルダは存在しません。確認後、処理をやり直して下さい。", 16 + 65536, "徒然Ceremony.NX")
+                    MsgBox("指定したフォルダは存在しません。確認後、処理をやり直して下さい。", vbCritical + vbMsgBoxSetForeground, "徒然Ceremony.NX")
                     errflg = True
                 Else
                     Select Case MsgBox("「はい」の場合は、従来のフォルダから指定したフォルダにデータを移行後、新しいルートフォルダとして利用します。" & vbCrLf & vbCrLf &
@@ -163,7 +163,7 @@ Partial Friend Class frmConfiguration
                             ' ↓フォルダ移行
                             ' 新フォルダが空かどうかの確認
                             If IO.Directory.GetFiles(folderName).GetLength(0) > 0 Or IO.Directory.GetDirectories(folderName).GetLength(0) > 0 Then
-                                MsgBox("指定したフォルダは空ではありません。中を空にしてからやり直して下さい。", 16 + 32 + 65536, "徒然Ceremony.NX")
+                                MsgBox("指定したフォルダは空ではありません。中を空にしてからやり直して下さい。", vbCritical + vbQuestion + vbMsgBoxSetForeground, "徒然Ceremony.NX")
                                 errflg = True
                             Else
                                 Text1.Enabled = False
@@ -190,7 +190,7 @@ Partial Friend Class frmConfiguration
                             newRoot = True
 
                         Case vbCancel
-                            MsgBox("設定変更は行なわれませんでした。", 16 + 32 + 65536, "徒然Ceremony.NX")
+                            MsgBox("設定変更は行なわれませんでした。", vbCritical + vbQuestion + vbMsgBoxSetForeground, "徒然Ceremony.NX")
                             errflg = True
                     End Select
                 End If

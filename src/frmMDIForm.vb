@@ -388,9 +388,9 @@ Friend Class frmMDIForm
     'ウィンドウのサイズを保存
     Private Sub WindowSizeSaveSub()
 
-        ' Bounds are stored only in the Normal state (0), so a maximized or minimized window never
+        ' Bounds are stored only in the Normal state, so a maximized or minimized window never
         ' overwrites the last restorable size.
-        If WindowState = 0 Then
+        If WindowState = FormWindowState.Normal Then
 
             Call SaveSetting("PelriRa", "Startup", "MDITop", CStr(Me.Top))
             Call SaveSetting("PelriRa", "Startup", "MDILeft", CStr(Me.Left))

@@ -238,7 +238,7 @@ Public Class frmTrimming
                 PhotoFitAndLocationSub()
                 TrimmingInitSub()
                 tsSave.Enabled = True       'ＸＢＵＴＴＯＮ,"保存する"ボタン
-            ElseIf e.KeyChar = Chr(27) Then 'ESC キー
+            ElseIf e.KeyChar = ChrW(Keys.Escape) Then 'ESC キー
                 PhotoFitAndLocationSub()
                 TrimmingInitSub()
             End If
