@@ -405,11 +405,11 @@ Module Module1
 
     End Sub
 
-    Public Function convFunction1(ByVal txt As String, ByVal pos As Boolean) As String
+    Public Function convFunction(ByVal txt As String, ByVal pos As Boolean) As String
         ' Removes CRLF, turns double quotes into single quotes and wraps the text in quotes. A
         ' comma follows unless pos is True for the last field. Example: He said "hi" gives "He
         ' said 'hi'",
-        convFunction1 = """" & Replace(Replace(txt, vbCrLf, ""), """", "'") & """" & IIf(pos = False, ",", "")
+        convFunction = """" & Replace(Replace(txt, vbCrLf, ""), """", "'") & """" & IIf(pos = False, ",", "")
     End Function
 
 

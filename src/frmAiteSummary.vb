@@ -247,14 +247,14 @@ Friend Class frmAiteSummary
             txt = ""
             ' The exported cells are the grid's formatted strings, so the CSV holds "1,234" and
             ' "\5,000" text, with blanks for zero.
-            txt = txt & convFunction1(CStr(DataGridView1.Item(0, RecCnt).Value), False)
-            txt = txt & convFunction1(CStr(DataGridView1.Item(1, RecCnt).Value), False)
-            txt = txt & convFunction1(CStr(DataGridView1.Item(2, RecCnt).Value), False)
-            txt = txt & convFunction1(CStr(DataGridView1.Item(3, RecCnt).Value), False)
-            txt = txt & convFunction1(CStr(DataGridView1.Item(4, RecCnt).Value), False)
-            txt = txt & convFunction1(CStr(DataGridView1.Item(5, RecCnt).Value), False)
+            txt = txt & convFunction(CStr(DataGridView1.Item(0, RecCnt).Value), False)
+            txt = txt & convFunction(CStr(DataGridView1.Item(1, RecCnt).Value), False)
+            txt = txt & convFunction(CStr(DataGridView1.Item(2, RecCnt).Value), False)
+            txt = txt & convFunction(CStr(DataGridView1.Item(3, RecCnt).Value), False)
+            txt = txt & convFunction(CStr(DataGridView1.Item(4, RecCnt).Value), False)
+            txt = txt & convFunction(CStr(DataGridView1.Item(5, RecCnt).Value), False)
             ' True is passed only for the final column of each line.
-            txt = txt & convFunction1(CStr(DataGridView1.Item(6, RecCnt).Value), True)
+            txt = txt & convFunction(CStr(DataGridView1.Item(6, RecCnt).Value), True)
             Sw.WriteLine(txt)
         Next
         '閉じる

@@ -299,17 +299,17 @@ Friend Class frmGetList
         For i = 0 To DataGridView1.RowCount - 1
             strBuf = ""
             '日付
-            strBuf = strBuf & convFunction1(DataGridView1(0, i).Value, False)
+            strBuf = strBuf & convFunction(DataGridView1(0, i).Value, False)
             '相手先
-            strBuf = strBuf & convFunction1(DataGridView1(1, i).Value, False)
+            strBuf = strBuf & convFunction(DataGridView1(1, i).Value, False)
             '金額
-            strBuf = strBuf & convFunction1(DataGridView1(2, i).Value, False)
+            strBuf = strBuf & convFunction(DataGridView1(2, i).Value, False)
             '品物
-            strBuf = strBuf & convFunction1(DataGridView1(3, i).Value, False)
+            strBuf = strBuf & convFunction(DataGridView1(3, i).Value, False)
             'お返し
-            strBuf = strBuf & convFunction1(DataGridView1(5, i).Value, False)
+            strBuf = strBuf & convFunction(DataGridView1(5, i).Value, False)
             '備考
-            strBuf = strBuf & convFunction1(DataGridView1(6, i).Value, True)
+            strBuf = strBuf & convFunction(DataGridView1(6, i).Value, True)
 
             fout.WriteLine(strBuf)
         Next

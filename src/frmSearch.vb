@@ -129,7 +129,7 @@ Friend Class frmSearch
         Dim m As Integer
 
         Dim YYYY As String '贈答年(西暦４桁)
-        Dim pDays As Integer '写真一枚目位置
+        Dim pNumber As Integer '写真一枚目位置
         Dim pFileName As String '写真ファイル名(相対パス)
 
         '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
@@ -149,7 +149,7 @@ Friend Class frmSearch
                             Do While fs.Position < fs.Length '催事記録ファイルの全レコードを処理する
                                 ' This captures the offset before the read, because reading a
                                 ' record moves the stream position past it.
-                                pDays = CInt(fs.Position)
+                                pNumber = CInt(fs.Position)
                                 If MdSend.CeSReadFunction(fs) = True Then '催事記録を１レコード読む
                                     ' A flag of "0" marks a record that is not deleted. Other
                                     ' flags are skipped.
@@ -173,10 +173,10 @@ Friend Class frmSearch
                                         ' stream offset taken before the read is divided by the
                                         ' record length, then 1 is added. For example, with a
                                         ' 200-byte record, offset 400 gives position 3.
-                                        pDays = Int(pDays / Len(MdSend.CeSFileRec)) + 1 '写真ファイル１枚目の位置
-                                        pFileName = MdSend.CeSPhotoFilePath(CStr(CDate(Trim(CeSFileRec.CeSYMD)).Year), pDays)
+                                        pNumber = Int(pNumber / Len(MdSend.CeSFileRec)) + 1 '写真ファイル１枚目の位置
+                                        pFileName = MdSend.CeSPhotoFilePath(CStr(CDate(Trim(CeSFileRec.CeSYMD)).Year), pNumber)
                                         DataGridView1(6, m - 1).Value = PhotoThumbsDispFunction(pFileName)
-                                        DataGridView1(6, m - 1).Tag = pDays
+                                        DataGridView1(6, m - 1).Tag = pNumber
                                     End If
                                 End If
                             Loop
@@ -215,7 +215,7 @@ Friend Class frmSearch
                         ' いただいたレコードがあるときはフィル
                         Using fs1 As New System.IO.FileStream(filename, System.IO.FileMode.Open, System.IO.FileAccess.Read)
                         Do While fs1.Position < fs1.Length ' いただいたレコードの全件を処理
-                            Dim pDays1 As Integer = CInt(fs1.Position)
+                            Dim recTop As Integer = CInt(fs1.Position)
                             If MdGet.CeRReadFunction(fs1) = True Then '催事記録を１レコードファイルから読む
                                 If MdGet.CeRFileRec.CeRFlag = "0" Then '削除済み以外（正常）の場合
                                     ' For received records, the year comes from the first four
@@ -240,10 +240,10 @@ Friend Class frmSearch
                                         ' This follows the same rule as sent records: offset
                                         ' divided by the record length, plus 1, gives this
                                         ' record's photo position within its own CeR file.
-                                        pDays = Int(pDays1 / Len(CeRFileRec)) + 1 '写真ファイル１枚目の位置
-                                        pFileName = CeRPhotoFilePath(pDays, CeRFileName) '一枚目の写真ファイル名
+                                        pNumber = Int(recTop / Len(CeRFileRec)) + 1 '写真ファイル１枚目の位置
+                                        pFileName = CeRPhotoFilePath(pNumber, CeRFileName) '一枚目の写真ファイル名
                                         DataGridView1(6, m - 1).Value = PhotoThumbsDispFunction(pFileName) 'オブジェクトに写真を表示
-                                        DataGridView1(6, m - 1).Tag = pDays '写真の位置（N枚目）を保存
+                                        DataGridView1(6, m - 1).Tag = pNumber '写真の位置（N枚目）を保存
 
                                         ' Received rows are coloured to match the blue legend
                                         ' shown in Label4. Sent rows keep the default colour.
@@ -365,8 +365,8 @@ Friend Class frmSearch
             Else
                 ' いただいたもの
                 Dim CeRFileName As String = CStr(.Item(0, e.RowIndex).Tag)
-                Dim CeRpDays As Integer = CInt(.Item(6, e.RowIndex).Tag)
-                PopupForm.pFileNameLink = MdGet.CeRPhotoFilePath(CeRpDays, CeRFileName)
+                Dim pNumber As Integer = CInt(.Item(6, e.RowIndex).Tag)
+                PopupForm.pFileNameLink = MdGet.CeRPhotoFilePath(pNumber, CeRFileName)
             End If
 
             ' モーダルを開く
@@ -420,22 +420,22 @@ Friend Class frmSearch
                 ' The photo column (6) is not exported, so the CSV columns match the header line
                 ' above.
                 recOrg = CStr(.Item(0, m).Value)
-                rec = rec & convFunction1(recOrg, False) ' 催事日
+                rec = rec & convFunction(recOrg, False) ' 催事日
                 recOrg = CStr(.Item(1, m).Value)
-                rec = rec & convFunction1(recOrg, False) ' 催事名
+                rec = rec & convFunction(recOrg, False) ' 催事名
                 recOrg = CStr(.Item(2, m).Value)
-                rec = rec & convFunction1(recOrg, False) ' 贈答日
+                rec = rec & convFunction(recOrg, False) ' 贈答日
                 recOrg = CStr(.Item(3, m).Value)
-                rec = rec & convFunction1(recOrg, False) ' 相手先
+                rec = rec & convFunction(recOrg, False) ' 相手先
                 recOrg = CStr(.Item(4, m).Value)
-                rec = rec & convFunction1(recOrg, False) ' 金額
+                rec = rec & convFunction(recOrg, False) ' 金額
                 recOrg = CStr(.Item(5, m).Value)
-                rec = rec & convFunction1(recOrg, False) ' 品物
+                rec = rec & convFunction(recOrg, False) ' 品物
                 recOrg = CStr(.Item(7, m).Value)
-                rec = rec & convFunction1(recOrg, False) ' お返し
+                rec = rec & convFunction(recOrg, False) ' お返し
                 recOrg = CStr(.Item(8, m).Value)
                 ' Only the last field passes True.
-                rec = rec & convFunction1(recOrg, True) ' 備考
+                rec = rec & convFunction(recOrg, True) ' 備考
 
                 objStrmWrit.WriteLine(rec)
             Next

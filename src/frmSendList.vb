@@ -180,9 +180,9 @@ Friend Class frmSendList
         For i = 0 To DataGridView1.RowCount - 1
             Dim strBuf As String = ""
             For Each c As Integer In {0, 1, 2, 3, 4, 6}
-                strBuf = strBuf & convFunction1(DataGridView1(c, i).Value, False)
+                strBuf = strBuf & convFunction(DataGridView1(c, i).Value, False)
             Next
-            strBuf = strBuf & convFunction1(DataGridView1(7, i).Value, True)
+            strBuf = strBuf & convFunction(DataGridView1(7, i).Value, True)
             fout.WriteLine(strBuf)
         Next
         fout.Close()
