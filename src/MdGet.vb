@@ -82,9 +82,9 @@ Module MdGet
         CeRNewRecNo = recCnt / Len(CeRFileRec) '新規追加レコードNoをセット
         'Picturebox.image あれば写真処理
         If Not (frmGetInput.PictureBox2.Image Is Nothing) Then
-            Dim TgA As String
-            TgA = CeRPhotoFilePath(CeRNewRecNo, CeRFileName)
-            PhotoWriteSub(frmGetInput.PictureBox1.Image, CeRphotoFolder, TgA)
+            Dim photoFile As String
+            photoFile = CeRPhotoFilePath(CeRNewRecNo, CeRFileName)
+            PhotoWriteSub(frmGetInput.PictureBox1.Image, CeRphotoFolder, photoFile)
         End If
     End Sub
     '********************************************************************************
@@ -104,14 +104,14 @@ Module MdGet
         FileClose(fileNo)
 
         '写真入れ替え処理
-        Dim p1 As String
-        p1 = CeRPhotoFilePath(CInt(frmGetInput.DataGridView1(4, rowSave).Tag), CeRFileName)
+        Dim photoFile As String
+        photoFile = CeRPhotoFilePath(CInt(frmGetInput.DataGridView1(4, rowSave).Tag), CeRFileName)
         ' The old photo is always removed first, so a cleared image leaves no file behind.
-        If System.IO.File.Exists(p1) Then
-            System.IO.File.Delete(p1)
+        If System.IO.File.Exists(photoFile) Then
+            System.IO.File.Delete(photoFile)
         End If
         If Not (frmGetInput.PictureBox2.Image Is Nothing) Then
-            PhotoWriteSub(frmGetInput.PictureBox1.Image, CeRphotoFolder, p1)
+            PhotoWriteSub(frmGetInput.PictureBox1.Image, CeRphotoFolder, photoFile)
         End If
     End Sub
     '********************************************************************************
@@ -132,9 +132,9 @@ Module MdGet
         FileClose(fileNo)
 
         '写真処理　フォルダーの写真名をSEARCH
-        Dim p1 As String
-        p1 = CeRPhotoFilePath(CInt(frmGetInput.DataGridView1(4, rowSave).Tag), CeRFileName)
-        If System.IO.File.Exists(p1) Then System.IO.File.Delete(p1)
+        Dim photoFile As String
+        photoFile = CeRPhotoFilePath(CInt(frmGetInput.DataGridView1(4, rowSave).Tag), CeRFileName)
+        If System.IO.File.Exists(photoFile) Then System.IO.File.Delete(photoFile)
     End Sub
     '****************************************************************************
     ' 依頼記録ファイル（レコード単位) DISK 読み込み

@@ -99,9 +99,9 @@ Module MdSend
         CeSNewRecNo = recCnt / Len(CeSFileRec) '新規追加レコードNoをセット
         'picture
         If Not (frmSendInput.PictureBox2.Image Is Nothing) Then
-            Dim TgA As String
-            TgA = CeSPhotoFilePath(YYYY, CeSNewRecNo)
-            PhotoWriteSub(frmSendInput.PictureBox1.Image, CeSPhotoFolderPath(YYYY), TgA)
+            Dim photoFile As String
+            photoFile = CeSPhotoFilePath(YYYY, CeSNewRecNo)
+            PhotoWriteSub(frmSendInput.PictureBox1.Image, CeSPhotoFolderPath(YYYY), photoFile)
         End If
     End Sub
 
@@ -132,15 +132,15 @@ Module MdSend
             FileClose(CeSFileNo)
 
             '写真処理
-            Dim p1 As String
-            p1 = CeSPhotoFilePath(YYYY, CInt(frmSendInput.DataGridView1(5, rowSave).Tag))
+            Dim photoFile As String
+            photoFile = CeSPhotoFilePath(YYYY, CInt(frmSendInput.DataGridView1(5, rowSave).Tag))
             ' With no image the old photo is removed, so the entry is left without a photo.
             If (frmSendInput.PictureBox2.Image Is Nothing) Then
-                If System.IO.File.Exists(p1) Then
-                    System.IO.File.Delete(p1)
+                If System.IO.File.Exists(photoFile) Then
+                    System.IO.File.Delete(photoFile)
                 End If
             Else
-                PhotoWriteSub(frmSendInput.PictureBox1.Image, CeSPhotoFolderPath(YYYY), p1)
+                PhotoWriteSub(frmSendInput.PictureBox1.Image, CeSPhotoFolderPath(YYYY), photoFile)
             End If
         Else
             CeSDeleteSub()
@@ -171,10 +171,10 @@ Module MdSend
         FileClose(CeSFileNo)
 
         '写真処理
-        Dim p1 As String
-        p1 = CeSPhotoFilePath(YYYY, CInt(frmSendInput.DataGridView1(5, rowSave).Tag))
-        If (System.IO.File.Exists(p1)) Then
-            System.IO.File.Delete(p1)
+        Dim photoFile As String
+        photoFile = CeSPhotoFilePath(YYYY, CInt(frmSendInput.DataGridView1(5, rowSave).Tag))
+        If (System.IO.File.Exists(photoFile)) Then
+            System.IO.File.Delete(photoFile)
         End If
     End Sub
 

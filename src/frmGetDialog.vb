@@ -162,7 +162,7 @@ Public Class frmGetDialog
     End Sub
 
     Private Sub updateBtn_Click(sender As Object, e As EventArgs) Handles updateBtn.Click
-        Dim newName As StreamWriter
+        Dim newFile As StreamWriter
         Dim DialogName As String
         Dim DateStr As String
 
@@ -193,8 +193,8 @@ Public Class frmGetDialog
 
         If lName = "" Then
             ' A new entry starts as an empty data file.
-            newName = New StreamWriter(DialogName, False)
-            newName.Close()
+            newFile = New StreamWriter(DialogName, False)
+            newFile.Close()
         Else
             ' lNodeName is the current base name without ".dat". The data file is renamed first,
             ' then the folder with the same base name, if one exists.
