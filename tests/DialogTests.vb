@@ -10,17 +10,13 @@ Public Class DialogTests
                    Dim f = App.frmLogin
                    Dim said As List(Of String) = Nothing
                    Dim stillOpen As Boolean
-                   Dim steps As New Windows.Forms.Timer With {.Interval = 200}
-                   AddHandler steps.Tick, Sub()
-                                              steps.Stop()
-                                              f.TextBox1.Text = "ちがう"
-                                              said = Answering(DialogResult.OK, Sub() f.okBtn.PerformClick())
-                                              stillOpen = f.Visible
-                                              f.TextBox1.Text = "ひみつ"
-                                              f.okBtn.PerformClick()
-                                          End Sub
-                   steps.Start()
-                   f.ShowDialog()
+                   WhenOpen(Of PelriRa.NX.frmLogin)(Sub(d)
+                                                        d.TextBox1.Text = "ちがう"
+                                                        said = Answering(DialogResult.OK, Sub() d.okBtn.PerformClick())
+                                                        stillOpen = d.Visible
+                                                        d.TextBox1.Text = "ひみつ"
+                                                        d.okBtn.PerformClick()
+                                                    End Sub, Sub() f.ShowDialog())
                    Assert.Equal({"パスワードが違います"}, said)
                    Assert.True(stillOpen)
                    Assert.False(f.Visible)

@@ -52,22 +52,14 @@ Friend Module Ui
     ''' </summary>
     Public Function Answering(result As DialogResult, action As Action) As List(Of String)
         Dim seen As New List(Of String)
-        Dim timer As New Windows.Forms.Timer With {.Interval = 100}
-        AddHandler timer.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                       If f.GetType().Name = "MessageBoxForm" Then
-                                           seen.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
-                                           f.DialogResult = result
-                                       End If
-                                   Next
-                               End Sub
-        timer.Start()
-        Try
-            action()
-        Finally
-            timer.Stop()
-            timer.Dispose()
-        End Try
+        WhileTicking(Sub(timer)
+                         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                             If f.GetType().Name = "MessageBoxForm" Then
+                                 seen.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                                 f.DialogResult = result
+                             End If
+                         Next
+                     End Sub, action)
         Return seen
     End Function
 
@@ -76,19 +68,28 @@ Friend Module Ui
     ''' </summary>
     Public Sub WhenOpen(Of T As Form)(steps As Action(Of T), action As Action)
         Dim failure As Exception = Nothing
+        WhileTicking(Sub(timer)
+                         Dim dialog As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                         If dialog IsNot Nothing AndAlso dialog.Visible Then
+                             timer.Stop()
+                             Try
+                                 steps(dialog)
+                             Catch ex As Exception
+                                 failure = ex
+                                 dialog.Dispose()
+                             End Try
+                         End If
+                     End Sub, action)
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    ''' <summary>
+    ''' Runs the action, which opens a modal window with its own loop, while a timer calls tick
+    ''' every 100 ms on the UI thread.
+    ''' </summary>
+    Private Sub WhileTicking(tick As Action(Of Windows.Forms.Timer), action As Action)
         Dim timer As New Windows.Forms.Timer With {.Interval = 100}
-        AddHandler timer.Tick, Sub()
-                                   Dim dialog As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
-                                   If dialog IsNot Nothing AndAlso dialog.Visible Then
-                                       timer.Stop()
-                                       Try
-                                           steps(dialog)
-                                       Catch ex As Exception
-                                           failure = ex
-                                           dialog.Dispose()
-                                       End Try
-                                   End If
-                               End Sub
+        AddHandler timer.Tick, Sub() tick(timer)
         timer.Start()
         Try
             action()
@@ -96,7 +97,6 @@ Friend Module Ui
             timer.Stop()
             timer.Dispose()
         End Try
-        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
     ''' <summary>Lets the shown forms handle their pending messages (Shown and the like).</summary>
